@@ -27,7 +27,7 @@ Public Class LoginForm
                 .ExtPermition = String.Empty
             End With
 
-            sqlQuery = "SELECT UserID,UserPW,IDType,ExtPermition,NowState FROM jomtAccountDB.jomtTesterUserIDTbl WHERE UserID = '" & MySqlHelper.EscapeString(txbUserID.Text) & "'"
+            sqlQuery = "SELECT UserID,UserPW,IDType,ExtPermition,NowState FROM " & LoginDB & " WHERE UserID = '" & MySqlHelper.EscapeString(txbUserID.Text) & "'"
 
             If DBQueryReader(sqlQuery) Then
                 UserInfo.UserID = sqlDataQuery(0)
@@ -71,7 +71,7 @@ ClearInput:
         Dim sqlQuery As String
 
         '로그인 상태 업데이트
-        sqlQuery = "UPDATE jomtAccountDB.jomtTesterUserIDTbl SET NowState = '1' WHERE UserID = '" & MySqlHelper.EscapeString(txbUserID.Text) & "'"
+        sqlQuery = "UPDATE " & LoginDB & " SET NowState = '1' WHERE UserID = '" & MySqlHelper.EscapeString(txbUserID.Text) & "'"
         If DBCommand(sqlQuery) Then
             NowStateUpdate = False
         Else

@@ -37,7 +37,7 @@ Partial Public Class MainForm
 
             ' A registered serial at step 31 is reprinted instead of registered again. The unit is
             ' not polled in that case.
-            If (Not DBSerialCheck()) Then
+            If (Not CreateSerialCompare(SerialNum)) Then
                 If (RePrintCheck()) Then
                     Print_Activate()
                     Dim PrintForm As New RePrintForm
@@ -413,7 +413,7 @@ TimerFin:
                 ' Tray columns are 1-based, so match index i updates column Tray(i+1)State.
                 ' Val(True) is -1, so Math.Abs gives the stored value 1. Only rows for the current
                 ' two-digit year and month are touched.
-                DBCmd = "UPDATE jomtTesterDB.jomtInfoRegStateTbl SET Tray" & TraySpot & "State = '" & Math.Abs(Val(True)) & "' WHERE UserID = '" & SqlString(IDName) & "' AND ModelNum = '" & SqlString(ModelCode) & "' AND TypeNum = '" & SqlString(TypeCode) & "' AND ColorNum = '" & SqlString(ColorCode) & "' AND UsageNum = '" & SqlString(ClassCode) & "' AND CreateYear = '" & Format(Now, "yy") & "' AND CreateMonth = '" & Format(Now, "MM") & "'"
+                DBCmd = "UPDATE " & InfoRegStateDB & " SET Tray" & TraySpot & "State = '" & Math.Abs(Val(True)) & "' WHERE UserID = '" & SqlString(IDName) & "' AND ModelNum = '" & SqlString(ModelCode) & "' AND TypeNum = '" & SqlString(TypeCode) & "' AND ColorNum = '" & SqlString(ColorCode) & "' AND UsageNum = '" & SqlString(ClassCode) & "' AND CreateYear = '" & Format(Now, "yy") & "' AND CreateMonth = '" & Format(Now, "MM") & "'"
                 If DBCommand(DBCmd) Then Return True
             End If
         Next

@@ -100,7 +100,7 @@ Partial Public Class MainForm
                                     Case 6
                                         If IsNumeric(TempData) Then
                                             If TempData < 21 And TempData > 0 Then
-                                                nudTray.Value = TempData
+                                                nudSerialCheck.Value = TempData
                                             Else
                                                 MsgBox("Serial 확인 횟수에 대한 데이터가 맞지 않습니다.", vbCritical)
                                             End If
@@ -313,7 +313,7 @@ Partial Public Class MainForm
         BrotherPrint.List_Refreash(dgvPrinter)
     End Sub
 
-    Private Sub MainForm_Click(sender As Object, e As EventArgs)
+    Private Sub MainForm_Click(sender As Object, e As EventArgs) Handles MyBase.Click
         txbPVSN.Focus()
     End Sub
 

@@ -3,11 +3,10 @@ Imports MySql.Data
 Imports System.Data.SqlClient
 Module mySQLModule
 
-    Const LocalHostIP As String = "192.168.0.250"
     Const UserName As String = "root"
     Const UserPasswrod As String = "<DB_PASSWORD>"
     Dim DataBaseName As String = "telranorOrderTestDB"
-    Dim Conn As String = "Server=" + LocalHostIP + ";" + "DataBase=" + DataBaseName + ";" + "user=" + UserName + ";" + "password=" + UserPasswrod + ";"
+    Dim Conn As String = "Server=" + My.Settings.ServerAddress + ";" + "DataBase=" + DataBaseName + ";" + "user=" + UserName + ";" + "password=" + UserPasswrod + ";"
     ''' <summary>
     ''' All helpers share this one connection, command and reader, so only one query can run at a
     ''' time.
@@ -66,12 +65,15 @@ Module mySQLModule
     ''' Database_Use's result is ignored. The connection is closed after the command, whether it
     ''' succeeds or fails.
     ''' </summary>
-    Public Function DBCommand(cmdStr As String) As Boolean
+    Public Function DBCommand(cmdStr As String, ParamArray Params() As MySqlParameter) As Boolean
         Try
             Call Database_Use()
             sqlCmd.CommandText = cmdStr
             sqlCmd.Connection = sqlCon
+            sqlCmd.Parameters.Clear()
+            sqlCmd.Parameters.AddRange(Params)
             sqlCmd.ExecuteNonQuery()
+            sqlCmd.Parameters.Clear()
             Call DBClose()
             DBCommand = True
         Catch ex As Exception

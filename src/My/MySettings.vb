@@ -1,0 +1,32 @@
+Option Strict On
+Option Explicit On
+
+Namespace My
+
+    Partial Friend NotInheritable Class MySettings
+
+        '''<summary>
+        '''  Address of the MySQL/MariaDB server that mySQLModule connects to.
+        '''</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("192.168.0.250")>
+        Public ReadOnly Property ServerAddress() As String
+            Get
+                Return CType(Me("ServerAddress"), String)
+            End Get
+        End Property
+    End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>
+        Friend ReadOnly Property Settings() As Global.MAXIMUM_Product_Program.My.MySettings
+            Get
+                Return Global.MAXIMUM_Product_Program.My.MySettings.Default
+            End Get
+        End Property
+    End Module
+End Namespace
