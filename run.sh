@@ -1,8 +1,12 @@
 #!/usr/bin/env bash
-# Starts the program here: MariaDB with the schema, then the program under Mono on $DISPLAY.
+# Starts the program here: MariaDB with the schema, CUPS with the label printers, the unit's
+# stand-in on /dev/ttyUSB9 (its options from DEVICE_ARGS), then the program under Mono on $DISPLAY.
 set -e
 source "$(dirname "$0")/scripts/services.sh"
 build_program
+build_shim
 start_mariadb
+start_cups
+start_unit ${DEVICE_ARGS:-}
 cd "$BIN"
-exec mono MAXIMUMProductProgram.exe
+mono MAXIMUMProductProgram.exe

@@ -9,6 +9,7 @@ export MONO_IOMAP=all
 
 build_program() {
   dotnet build "$ROOT/src/MAXIMUMProductProgram.vbproj" -c Release -nologo -v q || return 1
+  dotnet build "$ROOT/stubs/Device/Device.vbproj" -c Release -nologo -v q || return 1
   # The program's database server setting points at this machine.
   sed -i 's#<value>192\.168\.0\.250</value>#<value>127.0.0.1</value>#' "$BIN/MAXIMUMProductProgram.exe.config"
 }
@@ -27,4 +28,39 @@ start_mariadb() {
   # mySQLModule's account, as it is written there.
   db -e "CREATE USER IF NOT EXISTS 'root'@'127.0.0.1' IDENTIFIED BY '<DB_PASSWORD>';
          GRANT ALL PRIVILEGES ON *.* TO 'root'@'127.0.0.1' WITH GRANT OPTION;"
+}
+
+# Mono's SerialPort won't open a pty without this (stubs/ioctl-shim.c).
+build_shim() {
+  mkdir -p "$RUN"
+  [ "$RUN/ioctl-shim.so" -nt "$ROOT/stubs/ioctl-shim.c" ] ||
+    gcc -shared -fPIC -o "$RUN/ioctl-shim.so" "$ROOT/stubs/ioctl-shim.c" -ldl || return 1
+  export LD_PRELOAD="$RUN/ioctl-shim.so"
+}
+
+# CUPS, this machine's print spooler, with the label printers a try needs (no spaces in names).
+start_cups() {
+  lpstat -r 2>/dev/null | grep -q "is running" || cupsd || return 1
+  for _ in $(seq 40); do lpstat -r 2>/dev/null | grep -q "is running" && break; sleep 0.25; done
+  for printer in ${PRINTERS:-BoxPrinter WarrantyPrinter ProductPrinter}; do
+    lpstat -p "$printer" >/dev/null 2>&1 || lpadmin -p "$printer" -v file:///dev/null -E || return 1
+  done
+}
+
+# An X display for the program's windows, where none is set.
+start_display() {
+  if [ -z "${DISPLAY:-}" ]; then
+    Xvfb :97 -screen 0 1920x1080x24 >"$RUN/xvfb.log" 2>&1 &
+    export DISPLAY=:97
+    sleep 1
+  fi
+}
+
+# The unit's stand-in (stubs/Device) behind a pty pair whose near end looks like a serial port.
+start_unit() {
+  local port=${UNIT_PORT:-/dev/ttyUSB9}
+  rm -f "$port" "$RUN/unit-pty"
+  socat pty,raw,echo=0,link="$port" pty,raw,echo=0,link="$RUN/unit-pty" &
+  for _ in $(seq 40); do [ -e "$RUN/unit-pty" ] && break; sleep 0.25; done
+  mono "$ROOT/stubs/Device/bin/Release/net48/DeviceStandIn.exe" "$RUN/unit-pty" "$@" &
 }

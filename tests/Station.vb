@@ -1,0 +1,201 @@
+Imports System.Collections.Concurrent
+Imports System.IO
+Imports System.Reflection
+Imports System.Threading
+Imports MySql.Data.MySqlClient
+Imports MAXIMUM_Product_Program
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The station as the tests drive it: the program's forms on one UI thread (their default
+''' instances belong to it), MariaDB on 127.0.0.1, message boxes read and answered.
+''' </summary>
+Public Module Station
+    Public Const OperatorID As String = "op1"
+    Public Const OperatorPW As String = "pw1"
+    Public ReadOnly Messages As New List(Of String)
+    ''' <summary>The answer given to the next message boxes (OK unless a test says otherwise).</summary>
+    Public Answer As DialogResult = DialogResult.OK
+
+    Private ReadOnly Work As New BlockingCollection(Of Action)
+    Private UiThread As Thread
+
+    Friend ReadOnly Property Forms As Global.MAXIMUM_Product_Program.My.MyProject.MyForms
+        Get
+            Return Global.MAXIMUM_Product_Program.My.MyProject.Forms
+        End Get
+    End Property
+
+    Public ReadOnly Property ConfigDir As String
+        Get
+            Return Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Config")
+        End Get
+    End Property
+
+    ''' <summary>Runs a test body on the UI thread, with a fresh station, and rethrows its failure.</summary>
+    Public Sub OnUi(body As Action)
+        If UiThread Is Nothing Then
+            ' The program's database server setting points at this machine.
+            Global.MAXIMUM_Product_Program.My.MySettings.Default("ServerAddress") = "127.0.0.1"
+            UiThread = New Thread(Sub()
+                                      For Each item In Work.GetConsumingEnumerable()
+                                          item()
+                                      Next
+                                  End Sub)
+            UiThread.IsBackground = True
+            UiThread.SetApartmentState(ApartmentState.STA)
+            UiThread.Start()
+        End If
+        Dim failure As Exception = Nothing
+        Using done As New ManualResetEventSlim
+            Work.Add(Sub()
+                         Dim closer As New System.Windows.Forms.Timer With {.Interval = 50}
+                         AddHandler closer.Tick, AddressOf AnswerMessageBoxes
+                         Try
+                             Reset()
+                             closer.Start()
+                             body()
+                         Catch ex As Exception
+                             failure = ex
+                         Finally
+                             closer.Dispose()
+                             done.Set()
+                         End Try
+                     End Sub)
+            done.Wait()
+        End Using
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    Private Sub AnswerMessageBoxes(sender As Object, e As EventArgs)
+        For Each box As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If box.GetType().Name = "MessageBoxForm" AndAlso box.Visible AndAlso box.DialogResult = DialogResult.None Then
+                Dim text As FieldInfo = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                SyncLock Messages
+                    Messages.Add(CStr(text.GetValue(box)))
+                End SyncLock
+                box.DialogResult = Answer
+            End If
+        Next
+    End Sub
+
+    ''' <summary>True when a message box has shown a text containing the given part.</summary>
+    Public Function Said(part As String) As Boolean
+        SyncLock Messages
+            Return Messages.Any(Function(m) m.Contains(part))
+        End SyncLock
+    End Function
+
+    ''' <summary>Lets the program run (timers, threads, message boxes) until the condition holds.</summary>
+    Public Function Pump(condition As Func(Of Boolean), Optional seconds As Double = 20) As Boolean
+        Dim limit As DateTime = DateTime.Now.AddSeconds(seconds)
+        Do
+            Application.DoEvents()
+            If condition() Then Return True
+            Thread.Sleep(10)
+        Loop While DateTime.Now < limit
+        Return False
+    End Function
+
+    Public Sub Wait(seconds As Double)
+        Pump(Function() False, seconds)
+    End Sub
+
+    ''' <summary>As the program ends: every form closed, the database and saved options emptied.</summary>
+    Private Sub Reset()
+        For Each form As Form In Application.OpenForms.Cast(Of Form).ToList()
+            form.Dispose()
+        Next
+        Messages.Clear()
+        Answer = DialogResult.OK
+        ServerChanger(False)
+        Environment.SetEnvironmentVariable("BPAC_PRINT_LOG", Nothing)
+        For Each table As String In Column("SELECT CONCAT(table_schema, '.', table_name) FROM information_schema.tables WHERE table_schema LIKE 'telranor%'")
+            Sql("TRUNCATE TABLE " & table)
+        Next
+        Sql("INSERT INTO telranorAccountDB.telranorTesterUserIDTbl (UserID, UserPW, IDType) VALUES (@p0, @p1, '10')", OperatorID, OperatorPW)
+        If Directory.Exists(ConfigDir) Then Directory.Delete(ConfigDir, True)
+    End Sub
+
+    ''' <summary>Logs in through LoginForm, as an operator does; MainForm is open after a good login.</summary>
+    Public Function Login(Optional id As String = OperatorID, Optional pw As String = OperatorPW) As MainForm
+        Dim form As LoginForm = Forms.LoginForm
+        form.Show()
+        form.txbUserID.Text = id
+        form.txbUserPW.Text = pw
+        form.OK.PerformClick()
+        Return OpenMainForm()
+    End Function
+
+    Public Function OpenMainForm() As MainForm
+        Return Application.OpenForms.OfType(Of MainForm)().FirstOrDefault(Function(f) f.Visible)
+    End Function
+
+    ''' <summary>종료, then a new start of the program and a login.</summary>
+    Public Function Restart(form As MainForm) As MainForm
+        form.btnExit.PerformClick()
+        Return Login()
+    End Function
+
+    ''' <summary>Writes Config\Config.ini as the options panel saves it.</summary>
+    Public Sub SaveConfig(company As String, port As String, mode As Integer, alto As Boolean, Optional tray As Integer = 12, Optional serialCheck As Integer = 12)
+        Directory.CreateDirectory(ConfigDir)
+        File.WriteAllText(Path.Combine(ConfigDir, "Config.ini"), String.Join("|", company, 1, port, mode, alto, tray, serialCheck) & "|", Text.Encoding.UTF8)
+    End Sub
+
+    Public Sub SaveSetups(ParamArray rows As String())
+        Directory.CreateDirectory(ConfigDir)
+        File.WriteAllText(Path.Combine(ConfigDir, "Info.ini"), String.Concat(rows.Select(Function(r) r & "|@")), Text.Encoding.UTF8)
+    End Sub
+
+    Public Function Sql(command As String, ParamArray values As Object()) As Object
+        Using connection As New MySqlConnection("Server=127.0.0.1;user=root;password=<DB_PASSWORD>;")
+            connection.Open()
+            Using query As New MySqlCommand(command, connection)
+                For i As Integer = 0 To values.Length - 1
+                    query.Parameters.AddWithValue("@p" & i, values(i))
+                Next
+                Dim result As Object = query.ExecuteScalar()
+                Return If(TypeOf result Is DBNull, Nothing, result)
+            End Using
+        End Using
+    End Function
+
+    Public Function Column(command As String, ParamArray values As Object()) As List(Of String)
+        Dim result As New List(Of String)
+        Using connection As New MySqlConnection("Server=127.0.0.1;user=root;password=<DB_PASSWORD>;")
+            connection.Open()
+            Using query As New MySqlCommand(command, connection)
+                For i As Integer = 0 To values.Length - 1
+                    query.Parameters.AddWithValue("@p" & i, values(i))
+                Next
+                Using reader As MySqlDataReader = query.ExecuteReader()
+                    While reader.Read()
+                        result.Add(If(reader.IsDBNull(0), Nothing, reader.GetValue(0).ToString()))
+                    End While
+                End Using
+            End Using
+        End Using
+        Return result
+    End Function
+
+    ''' <summary>Calls a member that the form keeps private, as the program's own code does.</summary>
+    Public Function Private_(target As Object, name As String, ParamArray args As Object()) As Object
+        Dim member As MethodInfo = target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
+        Try
+            Return member.Invoke(target, args)
+        Catch ex As TargetInvocationException
+            Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
+            Return Nothing
+        End Try
+    End Function
+
+    Public Function Field(target As Object, name As String) As Object
+        Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
+    End Function
+
+    Public Sub SetField(target As Object, name As String, value As Object)
+        target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(target, value)
+    End Sub
+End Module
