@@ -328,7 +328,7 @@ ThreadFin:
 
             ' The shot count is reset to 0 and then read back. Any other value stops the
             ' registration.
-            If Not ShotReg(0) Then
+            If Not CBool(ShotReg(0)) Then
                 MsgBox("샷 정보 입력 실패 !", MsgBoxStyle.Critical)
                 GoTo TimerData
             End If
@@ -345,7 +345,7 @@ ThreadFin:
                 GoTo TimerData
             End If
 
-            If Not TraySuccess() Then
+            If ckbAutoFunc.Checked AndAlso Not TraySuccess() Then
                 MsgBox("데이터베이스에 Tray 내용을 등록하는 도중 오류가 발생하였습니다.", MsgBoxStyle.Critical)
                 GoTo TimerData
             End If

@@ -199,3 +199,52 @@ Public Module Station
         target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(target, value)
     End Sub
 End Module
+
+''' <summary>What a run of the station needs around the program: TD rows, label printers, a product search.</summary>
+Public Module Floor
+    Public ReadOnly Labels As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "labels"))
+
+    Public Sub AddTD(serial As String, testStep As String, frequency As String, power As String, Optional database As String = "telranorTesterDB")
+        Sql("INSERT INTO " & database & ".telranorCartridgeTbl (PV_SN, TestStep, PV_Frequency, Ct_Power, Ct_Motor_Lv, PV_Date, QC_Date, QC_Capacitor, QC_Grade) VALUES (@p0, @p1, @p2, @p3, '3', '2026-11-02', '2026-11-03', '1.0.0', 'A')", serial, testStep, frequency, power)
+    End Sub
+
+    ''' <summary>Print.ini naming the three CUPS queues and the blank label files.</summary>
+    Public Sub SavePrinters(Optional box As String = "BoxPrinter", Optional warranty As String = "WarrantyPrinter", Optional product As String = "ProductPrinter")
+        Directory.CreateDirectory(ConfigDir)
+        File.WriteAllText(Path.Combine(ConfigDir, "Print.ini"), String.Join("|",
+            box, Path.Combine(Labels, "Box.lbx"), "BoxCode", "BoxText",
+            warranty, Path.Combine(Labels, "Warranty.lbx"), "WarText",
+            product, Path.Combine(Labels, "Product.lbx"), "ProdCode", "ProdText", "ProdDate") & "|", Text.Encoding.UTF8)
+    End Sub
+
+    ''' <summary>Points the b-PAC stand-in at a new file and returns its path.</summary>
+    Public Function NewPrintLog() As String
+        Dim file As String = Path.Combine(Path.GetTempPath(), "bpac-" & Guid.NewGuid().ToString("N") & ".log")
+        Environment.SetEnvironmentVariable("BPAC_PRINT_LOG", file)
+        Return file
+    End Function
+
+    Public Function Printed(log As String) As String()
+        Return If(File.Exists(log), File.ReadAllLines(log), New String() {})
+    End Function
+
+    ''' <summary>Types a code and presses 검색, then lets the program run until the search has ended.</summary>
+    Public Function Search(main As MainForm, code As String, Optional seconds As Double = 30) As String
+        main.txbPVSN.Text = code
+        main.btnEnter.PerformClick()
+        Pump(Function() Not main.RunTimer.Enabled AndAlso main.txbPVSN.Text <> "제품 연결 대기" AndAlso main.txbPVSN.Text <> code, seconds)
+        Return main.txbPVSN.Text
+    End Function
+
+    ''' <summary>Runs the action once on the first visible form of type T, e.g. a modal dialog.</summary>
+    Public Sub WhenShown(Of T As Form)(action As Action(Of T))
+        Dim watch As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler watch.Tick, Sub()
+                                   Dim shown As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                                   If shown Is Nothing Then Exit Sub
+                                   watch.Dispose()
+                                   action(shown)
+                               End Sub
+        watch.Start()
+    End Sub
+End Module

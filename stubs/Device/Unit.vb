@@ -25,19 +25,20 @@ Module Unit
                 i += 1
             End If
         Next
-        Using port As New FileStream(args(0), FileMode.Open, FileAccess.ReadWrite)
+        ' One stream each way: a FileStream that reads and writes shares one buffer.
+        Using port As New FileStream(args(0), FileMode.Open, FileAccess.Read, FileShare.ReadWrite), reply As New FileStream(args(0), FileMode.Open, FileAccess.Write, FileShare.ReadWrite)
             Dim line As New StringBuilder
             Do
                 Dim b As Integer = port.ReadByte()
                 If b = -1 Then Return 0
                 If b = 10 Or b = 13 Then
                     If line.Length > 0 Then
-                        Dim reply As String = Answer(line.ToString())
+                        Dim frame As String = Answer(line.ToString())
                         line.Clear()
-                        If reply IsNot Nothing And Not Silent Then
-                            Dim bytes As Byte() = Encoding.ASCII.GetBytes(reply & vbLf)
-                            port.Write(bytes, 0, bytes.Length)
-                            port.Flush()
+                        If frame IsNot Nothing And Not Silent Then
+                            Dim bytes As Byte() = Encoding.ASCII.GetBytes(frame & vbLf)
+                            reply.Write(bytes, 0, bytes.Length)
+                            reply.Flush()
                         End If
                     End If
                 Else
