@@ -233,11 +233,12 @@ Partial Public Class MainForm
         Dim NowYear As String = Format(Now, "yy")
         Dim NowMonth As String = Format(Now, "MM")
 
-        ' The UPDATE is built only when at least one row matches this user, product codes, year
-        ' and month.
+        ' The UPDATE is built and run only when at least one row matches this user, product codes,
+        ' year and month.
         If BeforeTrayData(NowYear, NowMonth) = True Then
 
             TrayEndUpdate(NowYear, NowMonth)
+            DBCommand(DBCmd)
 
         End If
 

@@ -102,6 +102,8 @@ Partial Public Class MainForm
             Case ModeList.Prod_Input
                 ProdInputFunc(sender, e, txbPVSN.Text)
             Case ModeList.TDRecycle
+                ' A TD to recycle is looked up in the cartridge table, as TDSearch and DeleteData use.
+                TDUseCompare = True
                 TDRecycleFunc(sender, e, txbPVSN.Text)
         End Select
     End Sub
