@@ -8,5 +8,6 @@ build_shim
 start_mariadb
 start_cups
 start_unit ${DEVICE_ARGS:-}
+trap 'kill $UNIT_PIDS 2>/dev/null' EXIT
 cd "$BIN"
 mono MAXIMUMProductProgram.exe

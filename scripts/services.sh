@@ -61,6 +61,8 @@ start_unit() {
   local port=${UNIT_PORT:-/dev/ttyUSB9}
   rm -f "$port" "$RUN/unit-pty"
   socat pty,raw,echo=0,link="$port" pty,raw,echo=0,link="$RUN/unit-pty" &
+  UNIT_PIDS="$!"
   for _ in $(seq 40); do [ -e "$RUN/unit-pty" ] && break; sleep 0.25; done
   mono "$ROOT/stubs/Device/bin/Release/net48/DeviceStandIn.exe" "$RUN/unit-pty" "$@" &
+  UNIT_PIDS="$UNIT_PIDS $!"
 }

@@ -43,6 +43,8 @@ Partial Public Class MainForm
                     Dim PrintForm As New RePrintForm
                     PrintForm.Visible = False
                     PrintForm.ShowDialog()
+                    ' RePrintForm leaves one label active; the next registration prints them all again.
+                    Print_Activate()
                     GoTo ProdFin
                 End If
             End If

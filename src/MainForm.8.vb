@@ -108,21 +108,22 @@ Partial Public Class MainForm
         End Select
     End Sub
 
-    Private Sub rdbPD2_CheckedChanged(sender As Object, e As EventArgs) Handles rdbPD2.CheckedChanged
-        If Not rdbPD2.Checked Then Exit Sub
-        NowMode = ModeList.Prod_Input
-        pnRecycle.Visible = False
-        pnMaxInput.Visible = True
-        ' gbInputTD has one box for TestDate and Capacitor_FW; the firmware read overwrites it.
-        TDDataTxb = {txbTDStep, txbTDPower, txbTDDepth, txbTDNum, txbTDIDate, txbTDFreq, txbPDVersion, txbPDVersion, txbTDGrade}
-    End Sub
-
-    Private Sub rdbRecycle_CheckedChanged(sender As Object, e As EventArgs) Handles rdbRecycle.CheckedChanged
-        If Not rdbRecycle.Checked Then Exit Sub
-        NowMode = ModeList.TDRecycle
-        pnMaxInput.Visible = False
-        pnRecycle.Visible = True
-        TDDataTxb = {txbReOrder, txbRePower, txbReMotor, txbReSerial, txbReInput, txbReFreq, txbReTest, txbReCValue, txbReGrade}
+    ''' <summary>
+    ''' The checked mode sets NowMode, shows its panel and points TDDataTxb at its nine boxes in
+    ''' SearchList order.
+    ''' </summary>
+    Private Sub rdbPD2_CheckedChanged(sender As Object, e As EventArgs) Handles rdbPD2.CheckedChanged, rdbRecycle.CheckedChanged
+        If Not CType(sender, RadioButton).Checked Then Exit Sub
+        pnMaxInput.Visible = rdbPD2.Checked
+        pnRecycle.Visible = rdbRecycle.Checked
+        If rdbPD2.Checked Then
+            NowMode = ModeList.Prod_Input
+            ' gbInputTD has one box for TestDate and Capacitor_FW; the firmware read overwrites it.
+            TDDataTxb = {txbTDStep, txbTDPower, txbTDDepth, txbTDNum, txbTDIDate, txbTDFreq, txbPDVersion, txbPDVersion, txbTDGrade}
+        Else
+            NowMode = ModeList.TDRecycle
+            TDDataTxb = {txbReOrder, txbRePower, txbReMotor, txbReSerial, txbReInput, txbReFreq, txbReTest, txbReCValue, txbReGrade}
+        End If
     End Sub
 
     Private Sub LoadComportName()

@@ -23,6 +23,7 @@ Public Class ProductInputTests
                      Assert.Equal("ON", main.lbState.Text)
                      Assert.Equal("입력 완료", Search(main, "AB1234XYZ567"))
                      Assert.Equal("1.2.3", main.txbPDVersion.Text)
+                     Pump(Function() Printed(log).Length = 3, 10)
                  End Using
                  Dim first As String = Sql("SELECT CONCAT_WS('/', TestStep, Product_SN, Ct_SN, Ct_Model, Ct_Type, Ct_Abroad, Ct_Agency, Ct_Manufacture_Name, Ct_Max_ShotCnt) FROM telranorTesterDB.telranorCartridgeTbl WHERE PV_SN = 'TD00000001'")
                  ' Ct_SN is characters 10 to 12 of the code, then 7 to 9.
@@ -37,7 +38,9 @@ Public Class ProductInputTests
                      Assert.Equal("AB1234QRS890", main.dgvNowReg.Rows(0).Cells(0).Value)
                  End Using
                  Assert.Equal("2/2/0", Sql("SELECT CONCAT_WS('/', PD1_InfoTotalCnt, PD1_InfoMaxOk, PD1_InfoMaxNg) FROM telranorTesterDB.telranorMES_PD1Tbl WHERE PD1_Date = CURDATE()"))
-                 Assert.True(Pump(Function() Printed(log).Length = 6, 10))
+                 Pump(Function() Printed(log).Length = 6, 10)
+                 Assert.Equal("", String.Join(" / ", Messages))
+                 Assert.Equal(6, Printed(log).Length)
                  Dim box As String = Path.Combine(Labels, "Box.lbx")
                  Assert.Contains("printer=BoxPrinter" & vbTab & "template=" & box & vbTab & "BoxCode=AB1234XYZ567" & vbTab & "BoxText=AB1234XYZ567" & vbTab & "copies=1", Printed(log))
              End Sub)
@@ -105,6 +108,8 @@ Public Class ProductInputTests
                  Assert.Contains(lines, Function(l) l.StartsWith("printer=BoxPrinter"))
                  Assert.Contains(lines, Function(l) l.StartsWith("printer=WarrantyPrinter") And l.Contains("WarText=AB1234XYZ567"))
                  Assert.Contains(lines, Function(l) l.StartsWith("printer=ProductPrinter") And l.Contains("ProdDate=" & Format(Now, "yyyy.MM")))
+                 ' After the reprint every active label prints again.
+                 Assert.Equal({True, True, True}, PrintActive)
              End Sub)
     End Sub
 

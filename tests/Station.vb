@@ -149,33 +149,30 @@ Public Module Station
         File.WriteAllText(Path.Combine(ConfigDir, "Info.ini"), String.Concat(rows.Select(Function(r) r & "|@")), Text.Encoding.UTF8)
     End Sub
 
+    ''' <summary>A query on its own connection, values as @p0, @p1 …; the connection closes with it.</summary>
+    Private Function Query(command As String, values As Object()) As MySqlCommand
+        Dim connection As New MySqlConnection("Server=127.0.0.1;user=root;password=<DB_PASSWORD>;")
+        connection.Open()
+        Dim result As New MySqlCommand(command, connection)
+        For i As Integer = 0 To values.Length - 1
+            result.Parameters.AddWithValue("@p" & i, values(i))
+        Next
+        Return result
+    End Function
+
     Public Function Sql(command As String, ParamArray values As Object()) As Object
-        Using connection As New MySqlConnection("Server=127.0.0.1;user=root;password=<DB_PASSWORD>;")
-            connection.Open()
-            Using query As New MySqlCommand(command, connection)
-                For i As Integer = 0 To values.Length - 1
-                    query.Parameters.AddWithValue("@p" & i, values(i))
-                Next
-                Dim result As Object = query.ExecuteScalar()
-                Return If(TypeOf result Is DBNull, Nothing, result)
-            End Using
+        Using scalar As MySqlCommand = Query(command, values), connection As MySqlConnection = scalar.Connection
+            Dim result As Object = scalar.ExecuteScalar()
+            Return If(TypeOf result Is DBNull, Nothing, result)
         End Using
     End Function
 
     Public Function Column(command As String, ParamArray values As Object()) As List(Of String)
         Dim result As New List(Of String)
-        Using connection As New MySqlConnection("Server=127.0.0.1;user=root;password=<DB_PASSWORD>;")
-            connection.Open()
-            Using query As New MySqlCommand(command, connection)
-                For i As Integer = 0 To values.Length - 1
-                    query.Parameters.AddWithValue("@p" & i, values(i))
-                Next
-                Using reader As MySqlDataReader = query.ExecuteReader()
-                    While reader.Read()
-                        result.Add(If(reader.IsDBNull(0), Nothing, reader.GetValue(0).ToString()))
-                    End While
-                End Using
-            End Using
+        Using rows As MySqlCommand = Query(command, values), connection As MySqlConnection = rows.Connection, reader As MySqlDataReader = rows.ExecuteReader()
+            While reader.Read()
+                result.Add(If(reader.IsDBNull(0), Nothing, reader.GetValue(0).ToString()))
+            End While
         End Using
         Return result
     End Function
