@@ -50,8 +50,10 @@ start_cups() {
 # An X display for the program's windows, where none is set.
 start_display() {
   if [ -z "${DISPLAY:-}" ]; then
-    Xvfb :97 -screen 0 1920x1080x24 >"$RUN/xvfb.log" 2>&1 &
-    export DISPLAY=:97
+    local n=97
+    while [ -e "/tmp/.X$n-lock" ]; do n=$((n + 1)); done
+    Xvfb ":$n" -screen 0 1920x1080x24 >"$RUN/xvfb.log" 2>&1 &
+    export DISPLAY=":$n"
     sleep 1
   fi
 }
