@@ -8,7 +8,7 @@ build_shim && start_mariadb && start_cups || exit 1
 start_display
 cd "$ROOT/tests/bin/Release/net48" || exit 1
 run_tests() {
-  mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" \
+  timeout 1500 mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" \
     MAXIMUMProductProgram.Tests.dll -noshadow -parallel none -verbose | tee "$RUN/tests.log"
 }
 run_tests

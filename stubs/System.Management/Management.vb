@@ -1,9 +1,9 @@
 ' Stand-in for Windows' WMI (System.Management), which Mono does not implement. Only the members
 ' BrotherPrint.PrintState_Check calls. It answers Win32_Printer from the printers this machine has
 ' (PrinterSettings.InstalledPrinters, CUPS's queues under Mono); a queue that CUPS has disabled
-' (lpstat -p) reports WorkOffline true.
+' reports WorkOffline true.
 Imports System.Collections.Generic
-Imports System.Diagnostics
+Imports System.Runtime.InteropServices
 Imports System.Drawing.Printing
 
 Namespace System.Management
@@ -61,25 +61,35 @@ Namespace System.Management
             Return result
         End Function
 
-        ' lpstat -p prints "printer NAME disabled since ..." for each queue CUPS has disabled.
+        ' A disabled (cupsdisable) queue has the IPP printer-state 5, stopped. Asked of libcups, as
+        ' Mono's PrinterSettings does, without starting a process.
         Private Shared Function DisabledQueues() As HashSet(Of String)
             Dim names As New HashSet(Of String)
-            Try
-                Dim info As New ProcessStartInfo("lpstat", "-p") With {
-                    .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
-                info.EnvironmentVariables("LANG") = "C"
-                Using lpstat As Process = Process.Start(info)
-                    Dim output As String = lpstat.StandardOutput.ReadToEnd()
-                    lpstat.WaitForExit()
-                    For Each line As String In output.Split(ControlChars.Lf)
-                        Dim words As String() = line.Split(" "c)
-                        If words.Length > 2 AndAlso words(0) = "printer" AndAlso words(2) = "disabled" Then names.Add(words(1))
-                    Next
-                End Using
-            Catch ex As ComponentModel.Win32Exception
-                ' Without lpstat no queue is known to be disabled.
-            End Try
+            Dim dests As IntPtr
+            Dim count As Integer = cupsGetDests(dests)
+            For i As Integer = 0 To count - 1
+                ' cups_dest_t: name, instance, is_default, num_options, options.
+                Dim dest As IntPtr = IntPtr.Add(dests, i * (2 * IntPtr.Size + 8 + IntPtr.Size))
+                Dim numOptions As Integer = Marshal.ReadInt32(dest, 2 * IntPtr.Size + 4)
+                Dim options As IntPtr = Marshal.ReadIntPtr(dest, 2 * IntPtr.Size + 8)
+                If Marshal.PtrToStringAnsi(cupsGetOption("printer-state", numOptions, options)) = "5" Then
+                    names.Add(Marshal.PtrToStringAnsi(Marshal.ReadIntPtr(dest)))
+                End If
+            Next
+            cupsFreeDests(count, dests)
             Return names
+        End Function
+
+        <DllImport("libcups.so.2")>
+        Private Shared Function cupsGetDests(ByRef dests As IntPtr) As Integer
+        End Function
+
+        <DllImport("libcups.so.2")>
+        Private Shared Sub cupsFreeDests(count As Integer, dests As IntPtr)
+        End Sub
+
+        <DllImport("libcups.so.2")>
+        Private Shared Function cupsGetOption(name As String, count As Integer, options As IntPtr) As IntPtr
         End Function
     End Class
 
