@@ -69,8 +69,9 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub txbPVSN_TextChanged(sender As Object, e As EventArgs) Handles txbPVSN.TextChanged
-        ' RunStateFunc disables the box while it writes a status: only typed text is a scan.
-        ScanTyped = txbPVSN.Enabled
+        ' RunStateFunc disables the box while it writes a status: only typed text is a scan, and
+        ' an emptied box is none.
+        ScanTyped = txbPVSN.Enabled And txbPVSN.Text <> ""
         InputCnt = 0
     End Sub
 
@@ -109,8 +110,8 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' The checked mode sets NowMode, shows its panel and points TDDataTxb at its nine boxes in
-    ''' SearchList order.
+    ''' The checked mode sets NowMode, shows its panel and today's counts, and points TDDataTxb at
+    ''' its nine boxes in SearchList order.
     ''' </summary>
     Private Sub rdbPD2_CheckedChanged(sender As Object, e As EventArgs) Handles rdbPD2.CheckedChanged, rdbRecycle.CheckedChanged
         If Not CType(sender, RadioButton).Checked Then Exit Sub
@@ -124,6 +125,7 @@ Partial Public Class MainForm
             NowMode = ModeList.TDRecycle
             TDDataTxb = {txbReOrder, txbRePower, txbReMotor, txbReSerial, txbReInput, txbReFreq, txbReTest, txbReCValue, txbReGrade}
         End If
+        StartCountSetting()
     End Sub
 
     Private Sub LoadComportName()

@@ -55,6 +55,10 @@ Public Class MainScreenTests
                  Assert.Equal("실 패", main.txbPVSN.Text)
                  Wait(1)
                  Assert.Equal(1, Messages.Count)
+                 ' Emptying the box, as 초기화 does, is no scan.
+                 main.txbPVSN.Text = ""
+                 Wait(1)
+                 Assert.Equal(1, Messages.Count)
 
                  Dim enter As New KeyEventArgs(Keys.Enter)
                  Private_(main.txbPVSN, "OnKeyDown", enter)

@@ -17,9 +17,12 @@ Public Class RecycleAndTrayTests
                  AddTD("TD00000015", "15", "40000", "120")
                  AddTestRows("TD00000031")
                  AddTestRows("TD00000023")
-                 SaveConfig("ACME", "", 1, False)
+                 Sql("INSERT INTO telranorTesterDB.telranorMES_PD1Tbl (PD1_Date, PD1_RecycleCnt) VALUES (CURDATE(), 2)")
+                 SaveConfig("ACME", "", 0, False)
                  Dim main As MainForm = Login()
-                 Assert.True(main.rdbRecycle.Checked)
+                 main.rdbRecycle.PerformClick()
+                 Assert.True(main.pnRecycle.Visible)
+                 Assert.Equal("2", main.txbDayCount.Text)
                  main.ckbAutoFunc.Checked = False
 
                  Assert.Equal("성 공", Search(main, "TD00000031"))
@@ -29,7 +32,7 @@ Public Class RecycleAndTrayTests
                  Assert.Equal("40000", main.txbReFreq.Text)
                  main.btnReDel.PerformClick()
                  Assert.Equal("삭제 성공", main.txbPVSN.Text)
-                 Assert.Equal("1", main.txbDayCount.Text)
+                 Assert.Equal("3", main.txbDayCount.Text)
                  Assert.Equal("15///31/" & Format(Now, "yyyy-MM-dd"), Sql("SELECT CONCAT_WS('/', TestStep, IFNULL(Product_SN, ''), IFNULL(Ct_SN, ''), Delete_TestStep, Delete_Date) FROM telranorTesterDB.telranorCartridgeTbl WHERE PV_SN = 'TD00000031'"))
                  Assert.Equal("0", Sql("SELECT COUNT(*) FROM telranorTesterDB.telranorHFTestTbl WHERE PV_SN = 'TD00000031'").ToString())
                  Assert.Equal("0", Sql("SELECT COUNT(*) FROM telranorTesterDB.telranorRFTestTbl WHERE PV_SN = 'TD00000031'").ToString())
@@ -39,8 +42,8 @@ Public Class RecycleAndTrayTests
                  main.ckbAutoFunc.Checked = True
                  Assert.Equal("삭제 성공", Search(main, "TD00000023"))
                  Assert.Equal("삭제 성공", Search(main, "TD00000015"))
-                 Assert.Equal("2", main.txbDayCount.Text)
-                 Assert.Equal("2", Sql("SELECT PD1_RecycleCnt FROM telranorTesterDB.telranorMES_PD1Tbl").ToString())
+                 Assert.Equal("4", main.txbDayCount.Text)
+                 Assert.Equal("4", Sql("SELECT PD1_RecycleCnt FROM telranorTesterDB.telranorMES_PD1Tbl").ToString())
 
                  Assert.Equal("실 패", Search(main, "TD0001"))
                  Assert.True(Said("잘못된 TD 번호입니다."))
