@@ -35,13 +35,13 @@ Partial Public Class MainForm
         cboRegType.Items.AddRange(TypeName)
         cboRegColor.Items.AddRange(ColorName)
 
-        ' Product input is in force unless Config.ini saved another mode.
+        ' Product input is in force unless Config.ini saved another mode; checking a mode loads its
+        ' counts.
         rdbPD2.Checked = True
         For index As Short = 0 To SaveList.MaxSave - 1
             OptionLoad(index)
         Next
         Print_Activate()
-        StartCountSetting()
         NowRegCheck()
         NowTimer.Start()
     End Sub
