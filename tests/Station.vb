@@ -228,6 +228,9 @@ Public Module Floor
     ''' <summary>Types a code and presses 검색, then lets the program run until the search has ended.</summary>
     Public Function Search(main As MainForm, code As String, Optional seconds As Double = 30) As String
         main.txbPVSN.Text = code
+        ' 검색 starts this search; left pending, the typed text would start a second one from
+        ' ScanTimer (RePrintForm's dialog leaves the box as typed).
+        SetField(main, "ScanTyped", False)
         main.btnEnter.PerformClick()
         Pump(Function() Not main.RunTimer.Enabled AndAlso main.txbPVSN.Text <> "제품 연결 대기" AndAlso main.txbPVSN.Text <> code, seconds)
         Return main.txbPVSN.Text
