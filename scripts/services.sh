@@ -25,7 +25,7 @@ start_mariadb() {
     for _ in $(seq 60); do mariadb-admin --socket="$DB_SOCKET" ping >/dev/null 2>&1 && break; sleep 0.5; done
   fi
   db <"$ROOT/src/schema.sql" || return 1
-  # mySQLModule's account, as it is written there.
+  # The program's database account, as its settings (App.config) name it.
   db -e "CREATE USER IF NOT EXISTS 'root'@'127.0.0.1' IDENTIFIED BY '<DB_PASSWORD>';
          GRANT ALL PRIVILEGES ON *.* TO 'root'@'127.0.0.1' WITH GRANT OPTION;"
 }

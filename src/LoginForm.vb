@@ -56,7 +56,8 @@ Public Class LoginForm
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, vbCritical)
+            GoTo ClearInput
         End Try
 
         '실패하면 공통 메세지임

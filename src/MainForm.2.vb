@@ -281,8 +281,11 @@ ThreadFin:
                     MsgBox("주파수를 읽어오지 못했습니다. 연결을 확인하여 주십시오.", MsgBoxStyle.Exclamation)
                     GoTo TimerErr
                 End If
+                ' A unit that differs is given the expected values, which are read back before
+                ' the second comparison.
                 If FreqCompare(ReturnPoint) Then
                     FreqPowerReg(TDData(5), TDData(1))
+                    ReturnPoint = FreqPowerSearch()
                 End If
                 If FreqCompare(ReturnPoint) Then
                     ErrorData = True
@@ -336,7 +339,7 @@ ThreadFin:
             End If
 
             ReturnPoint = ShotSearch()
-            If Not ReturnPoint = 0 Then
+            If Not ReturnPoint = "0" Then
                 MsgBox("샷 수 정보 확인 실패 !", MsgBoxStyle.Critical)
                 GoTo TimerData
             End If
@@ -366,12 +369,12 @@ TimerErr:
             TDDataTxb(5).BackColor = Color.Red
             TDDataTxb(1).BackColor = Color.Red
 ' TimerErr falls through to here on purpose. A failure is counted only for data faults
-' (ErrorData); communication faults are not counted.
+' (ErrorData); communication faults are not counted. A counted failure sets the TD to step 30.
 TimerData:
             RunStateFunc("입력 실패", Color.Red)
             If ErrorData Then
-                If TodayCountSet(False) Then
-                    If DBProdFailReg() Then RunStateFunc("T 수량 에러", Color.Red)
+                If Not TodayCountSet(False) Then
+                    If Not DBProdFailReg() Then RunStateFunc("T 수량 에러", Color.Red)
                 End If
             End If
             GoTo TimerFin

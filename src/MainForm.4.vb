@@ -43,7 +43,7 @@ Partial Public Class MainForm
     ''' Every display box hands focus back to txbPVSN with the caret at the end, so typed input
     ''' always appends there and never lands in a display field.
     ''' </summary>
-    Private Sub txbReFreq_GotFocus(sender As Object, e As EventArgs) Handles txbDayCount.GotFocus, txbReCValue.GotFocus, txbReOrder.GotFocus, txbRePower.GotFocus, txbReMotor.GotFocus, txbReFreq.GotFocus, txbReGrade.GotFocus, txbReSerial.GotFocus, txbReTest.GotFocus, txbReInput.GotFocus, txbFailCount.GotFocus, txbSucCount.GotFocus, txbAllCount.GotFocus, txbTDNum.GotFocus, txbTDFreq.GotFocus, txbTDStep.GotFocus, txbTDIDate.GotFocus, txbTDPower.GotFocus, txbTDDepth.GotFocus, txbTDGrade.GotFocus, txbPDVersion.GotFocus, txbPDCP.GotFocus, txbPDAgency.GotFocus, txbPDCC.GotFocus, txbPDType.GotFocus, txbPDModel.GotFocus, txbPDNum.GotFocus
+    Private Sub txbReFreq_GotFocus(sender As Object, e As EventArgs) Handles txbDayCount.GotFocus, txbReCValue.GotFocus, txbReOrder.GotFocus, txbRePower.GotFocus, txbReMotor.GotFocus, txbReFreq.GotFocus, txbReGrade.GotFocus, txbReSerial.GotFocus, txbReTest.GotFocus, txbReInput.GotFocus, txbFailCount.GotFocus, txbSucCount.GotFocus, txbAllCount.GotFocus, txbTDNum.GotFocus, txbTDFreq.GotFocus, txbTDStep.GotFocus, txbTDIDate.GotFocus, txbTDPower.GotFocus, txbTDDepth.GotFocus, txbTDGrade.GotFocus, txbPDVersion.GotFocus, txbPDCP.GotFocus, txbPDAgency.GotFocus, txbPDCC.GotFocus, txbPDType.GotFocus, txbPDModel.GotFocus, txbPDNum.GotFocus, txbPDColor.GotFocus
         txbPVSN.Focus()
         txbPVSN.Select(txbPVSN.Text.Length, 0)
     End Sub
@@ -300,7 +300,8 @@ Partial Public Class MainForm
     Private Sub btnRegDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegDel.Click
         Dim DelRow As Integer
         ' Only the row of the first selected cell is removed, even when cells in several rows are
-        ' selected.
+        ' selected. With no cell selected, or one in the blank entry row, nothing is removed.
+        If dgvDataSet.SelectedCells.Count = 0 OrElse dgvDataSet.SelectedCells.Item(0).OwningRow.IsNewRow Then Exit Sub
         DelRow = dgvDataSet.SelectedCells.Item(0).RowIndex
         dgvDataSet.Rows.RemoveAt(DelRow)
         OptionChange = True
@@ -315,12 +316,17 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub btnOpSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpSave.Click
-        ' Each of the three files is reloaded right after its own save succeeds.
+        ' Each of the three files is reloaded right after its own save succeeds. When one fails,
+        ' OptionChange stays set, so leaving the options panel asks again.
+        Dim Saved As Boolean = True
         For index As Integer = 0 To 2
             If (OptionSave(index) = True) Then
                 OptionLoad(index)
+            Else
+                Saved = False
             End If
         Next
+        If Not Saved Then Exit Sub
         MsgBox("저장완료", MsgBoxStyle.Information)
         OptionChange = False
     End Sub

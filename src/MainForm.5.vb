@@ -377,6 +377,7 @@ Partial Public Class MainForm
 
         If TraySetSuccess Then
             Dim MinSerial As String = SerialMaxSearch(NowYear, NowMonth)
+            If MinSerial = "False" Then Exit Sub
             If MinSerial = "0" Then
                 MinSerial = CtNumMaxSearch(NowYear, NowMonth)
                 If MinSerial = "NULL" Then
@@ -401,12 +402,12 @@ Partial Public Class MainForm
 
     Private Function CtNumMaxSearch(NowYear As Short, NowMonth As Short) As String
         If TDUseCompare Then
-            DBCmd = "SELECT IFNULL(max(Ct_SN),0) FROM " + ApplyCartDB + " WHERE Ct_Manufacture_Year = '" & NowYear & "' AND Ct_Manufacture_Month = '" & NowMonth & "' AND Ct_SN LIKE '" + ClassCode + ColorCode + "%' AND Ct_Model = '" + txbPDModel.Text + "' AND Ct_SN > 100000 AND (Ct_Type = '" + txbPDType.Text + "' OR Ct_Type = 'SET')"
+            DBCmd = "SELECT IFNULL(max(Ct_SN),0) FROM " + ApplyCartDB + " WHERE Ct_Manufacture_Year = '" & NowYear & "' AND Ct_Manufacture_Month = '" & NowMonth & "' AND Ct_SN LIKE '" + ClassCode + ColorCode + "%' AND Ct_Model = @Model AND Ct_SN > 100000 AND (Ct_Type = @Type OR Ct_Type = 'SET')"
         Else
-            DBCmd = "SELECT IFNULL(max(Ct_SN),0) FROM " + ApplyNonTDDB + " WHERE Ct_Manufacture_Year = '" & NowYear & "' AND Ct_Manufacture_Month = '" & NowMonth & "' AND Ct_SN LIKE '" + ClassCode + ColorCode + "%' AND Ct_Model = '" + txbPDModel.Text + "' AND Ct_SN > 100000 AND (Ct_Type = '" + txbPDType.Text + "' OR Ct_Type = 'SET')"
+            DBCmd = "SELECT IFNULL(max(Ct_SN),0) FROM " + ApplyNonTDDB + " WHERE Ct_Manufacture_Year = '" & NowYear & "' AND Ct_Manufacture_Month = '" & NowMonth & "' AND Ct_SN LIKE '" + ClassCode + ColorCode + "%' AND Ct_Model = @Model AND Ct_SN > 100000 AND (Ct_Type = @Type OR Ct_Type = 'SET')"
         End If
 
-        Dim CTMAX As String = DBQueryScalar(DBCmd)
+        Dim CTMAX As String = DBQueryScalar(DBCmd, New MySql.Data.MySqlClient.MySqlParameter("@Model", txbPDModel.Text), New MySql.Data.MySqlClient.MySqlParameter("@Type", txbPDType.Text))
 
         If CTMAX = "False" Then
             MsgBox("최대값을 불러올 수 없습니다.", vbCritical)

@@ -3,8 +3,9 @@ Imports MySql.Data
 Imports System.Data.SqlClient
 Module mySQLModule
 
-    Const UserName As String = "root"
-    Const UserPasswrod As String = "<DB_PASSWORD>"
+    ' The database account comes from the settings DataBaseUser and DataBasePassword (App.config).
+    Dim UserName As String = My.Settings.DataBaseUser
+    Dim UserPasswrod As String = My.Settings.DataBasePassword
     Dim DataBaseName As String = "telranorOrderTestDB"
     Dim Conn As String = "Server=" + My.Settings.ServerAddress + ";" + "DataBase=" + DataBaseName + ";" + "user=" + UserName + ";" + "password=" + UserPasswrod + ";"
     ''' <summary>
@@ -85,19 +86,25 @@ Module mySQLModule
 
     ''' <summary>
     ''' On any error this shows a message box and returns the text "False". Callers cannot tell that
-    ''' apart from a stored value "False".
+    ''' apart from a stored value "False". A NULL result, like no row, gives an empty string. The
+    ''' connection is closed after the query, as in DBCommand.
     ''' </summary>
-    Public Function DBQueryScalar(cmdStr As String) As String
+    Public Function DBQueryScalar(cmdStr As String, ParamArray Params() As MySqlParameter) As String
         Try
             Call Database_Use()
             sqlCmd.CommandText = cmdStr
             sqlCmd.Connection = sqlCon
+            sqlCmd.Parameters.Clear()
+            sqlCmd.Parameters.AddRange(Params)
 
-            Dim TempStr As String = CStr(sqlCmd.ExecuteScalar())
+            Dim TempStr As String = Convert.ToString(sqlCmd.ExecuteScalar())
+            sqlCmd.Parameters.Clear()
+            Call DBClose()
 
             DBQueryScalar = TempStr
         Catch ex As Exception
             MsgBox("MySQL Command Error:" + vbCrLf + Err.Description)
+            Call DBClose()
             DBQueryScalar = "False"
         End Try
     End Function
@@ -135,7 +142,7 @@ Module mySQLModule
 
                 For i = 0 To (DataCountTemp - 1) Step 1
                     DataType = sqlData.GetDataTypeName(i)
-                    If DataType = "DATE" Then
+                    If DataType = "DATE" AndAlso Not sqlData.IsDBNull(i) Then
                         DataTemp = sqlData.GetDateTime(i)
                     Else
                         DataTemp = sqlData.GetValue(i)

@@ -59,6 +59,18 @@ Public Class LoginAndSetupTests
                  main.btnRegReset.PerformClick()
                  Assert.False(main.pnRegType.Enabled)
                  Assert.False(main.pnRegColor.Enabled)
+                 ' A row with empty cells fails to save: no success is shown, and the edits stay unsaved.
+                 main.dgvDataSet.Rows.Add("Half")
+                 main.btnOpSave.PerformClick()
+                 Assert.True(Said("저장 도중 오류가 발생하였습니다."))
+                 Assert.False(Said("저장완료"))
+                 Assert.True(Field(main, "OptionChange"))
+                 ' 행삭제 leaves the blank entry row, and removes a row of setups.
+                 main.dgvDataSet.CurrentCell = main.dgvDataSet.Rows(main.dgvDataSet.NewRowIndex).Cells(0)
+                 main.btnRegDel.PerformClick()
+                 Assert.Equal(3, main.dgvDataSet.Rows.Count)
+                 main.dgvDataSet.CurrentCell = main.dgvDataSet.Rows(1).Cells(0)
+                 main.btnRegDel.PerformClick()
                  main.btnOpSave.PerformClick()
                  Assert.True(Said("저장완료"))
                  main.btnOpExit.PerformClick()

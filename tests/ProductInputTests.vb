@@ -136,6 +136,7 @@ Public Class ProductInputTests
                  AddTD("TD00000015", "15", "40000", "120")
                  AddTD("TD00000031", "31", "40000", "120")
                  AddTD("TD0000FREQ", "23", "41000", "120")
+                 AddTD("TD00000FW0", "23", "40000", "120")
                  Dim main As MainForm = Station("Line A|MAX|SET|82|10|WHITE|1")
                  main.ckbPrintUse.Checked = False
                  For Each fault In {({"TD00000404", "데이터 에러"}), ({"TD00000015", "공정 순서 불량"}), ({"TD00000031", "중복 처리"})}
@@ -144,16 +145,27 @@ Public Class ProductInputTests
                          Assert.Equal(fault(1), Search(main, "AB1234XYZ567"))
                      End Using
                  Next
-                 ' A unit whose frequency differs from the TD's fails, and is given the TD's values.
+                 ' A unit whose frequency differs from the TD's is given the TD's values and registers.
                  Using unit As New UnitStandIn("--td", "TD0000FREQ", "--freq", "40000")
                      Private_(main, "OpenSerial", UnitStandIn.Port)
-                     Assert.Equal("입력 실패", Search(main, "AB1234XYZ567"))
                      Assert.Equal("입력 완료", Search(main, "AB1234XYZ567"))
                  End Using
-                 ' The step checks fail without counting; the data faults count.
-                 Assert.Equal("3/1/2", Sql("SELECT CONCAT_WS('/', PD1_InfoTotalCnt, PD1_InfoMaxOk, PD1_InfoMaxNg) FROM telranorTesterDB.telranorMES_PD1Tbl"))
-                 Assert.Equal("2", main.txbFailCount.Text)
                  Assert.Equal("31", Sql("SELECT TestStep FROM telranorTesterDB.telranorCartridgeTbl WHERE PV_SN = 'TD0000FREQ'"))
+                 ' A firmware version without a dot is a data fault: counted, and the TD set to step
+                 ' 30, from which a good unit registers and takes the failure back.
+                 Using unit As New UnitStandIn("--td", "TD00000FW0", "--fw", "100")
+                     Private_(main, "OpenSerial", UnitStandIn.Port)
+                     Assert.Equal("입력 실패", Search(main, "AB1234XYZ568"))
+                 End Using
+                 Assert.Equal("30", Sql("SELECT TestStep FROM telranorTesterDB.telranorCartridgeTbl WHERE PV_SN = 'TD00000FW0'"))
+                 Assert.Equal("2", main.txbFailCount.Text)
+                 Using unit As New UnitStandIn("--td", "TD00000FW0")
+                     Private_(main, "OpenSerial", UnitStandIn.Port)
+                     Assert.Equal("입력 완료", Search(main, "AB1234XYZ568"))
+                 End Using
+                 ' The step checks fail without counting; the data faults count.
+                 Assert.Equal("4/2/1", Sql("SELECT CONCAT_WS('/', PD1_InfoTotalCnt, PD1_InfoMaxOk, PD1_InfoMaxNg) FROM telranorTesterDB.telranorMES_PD1Tbl"))
+                 Assert.Equal("1", main.txbFailCount.Text)
              End Sub)
     End Sub
 

@@ -32,6 +32,16 @@ Public Class RulesTests
     End Sub
 
     <Fact>
+    Public Sub DBQueries_ReadANullAsEmptyOrZero()
+        OnUi(Sub()
+                 Assert.Equal("", DBQueryScalar("SELECT NULL"))
+                 Assert.Equal(2, DBQueryReader("SELECT CAST(NULL AS DATE), DATE('2026-12-16')"))
+                 Assert.Equal(New Object() {"0", New DateTime(2026, 12, 16)}, sqlDataQuery)
+                 Assert.Empty(Messages)
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RunTimer_TestStepRule()
         OnUi(Sub()
                  Dim main As MainForm = Login()

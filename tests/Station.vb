@@ -36,8 +36,9 @@ Public Module Station
     ''' <summary>Runs a test body on the UI thread, with a fresh station, and rethrows its failure.</summary>
     Public Sub OnUi(body As Action)
         If UiThread Is Nothing Then
-            ' The program's database server setting points at this machine.
+            ' The program's database settings point at this machine's server and account.
             Global.MAXIMUM_Product_Program.My.MySettings.Default("ServerAddress") = "127.0.0.1"
+            Global.MAXIMUM_Product_Program.My.MySettings.Default("DataBasePassword") = "<DB_PASSWORD>"
             UiThread = New Thread(Sub()
                                       For Each item In Work.GetConsumingEnumerable()
                                           item()

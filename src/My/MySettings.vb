@@ -15,6 +15,28 @@ Namespace My
                 Return CType(Me("ServerAddress"), String)
             End Get
         End Property
+
+        '''<summary>
+        '''  Account that mySQLModule logs in with.
+        '''</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("root")>
+        Public ReadOnly Property DataBaseUser() As String
+            Get
+                Return CType(Me("DataBaseUser"), String)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Password of DataBaseUser. It is kept in App.config only, not in the program.
+        '''</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property DataBasePassword() As String
+            Get
+                Return CType(Me("DataBasePassword"), String)
+            End Get
+        End Property
     End Class
 
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),
