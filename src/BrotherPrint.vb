@@ -95,7 +95,7 @@ Module BrotherPrint
             MsgBox("인쇄 중 오류 발생 !" & vbCrLf & ex.Message, vbCritical)
         End Try
     End Sub
-    Public Sub List_Refreash(ApplyDgv As DataGridView)
+    Public Sub List_Refresh(ApplyDgv As DataGridView)
         Dim PrinterList As New ArrayList(PrinterSettings.InstalledPrinters)
         PrinterList.Sort()
         Dim Printer As String

@@ -51,7 +51,7 @@ Partial Public Class MainForm
         Frequency = 5
         TestDate = 6
         Capacitor_FW = 7
-        Grede = 8
+        Grade = 8
         ''' <summary>
         ''' maxList is 9 because members 0 to 8 come before it. A new search field goes above it and
         ''' raises this value.

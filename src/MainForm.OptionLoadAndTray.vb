@@ -62,16 +62,16 @@ Partial Public Class MainForm
                                         End If
                                     Case 2
                                         Call LoadComportName()
-                                        Dim Test As Boolean = False
+                                        Dim PortFound As Boolean = False
                                         For j = 0 To cboComPort.Items.Count - 1
                                             cboComPort.SelectedIndex = j
                                             If TempData = cboComPort.SelectedItem Then
-                                                Test = True
+                                                PortFound = True
                                                 Call OpenSerial(TempData)
                                                 Exit For
                                             End If
                                         Next
-                                        If Not Test Then
+                                        If Not PortFound Then
                                             cboComPort.SelectedIndex = -1
                                             cboComPort.Text = "SELECT!"
                                         End If
@@ -310,7 +310,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub btnPtRefresh_Click(sender As Object, e As EventArgs) Handles btnPtRefresh.Click
-        BrotherPrint.List_Refreash(dgvPrinter)
+        BrotherPrint.List_Refresh(dgvPrinter)
     End Sub
 
     Private Sub MainForm_Click(sender As Object, e As EventArgs) Handles MyBase.Click

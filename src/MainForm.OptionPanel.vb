@@ -43,7 +43,7 @@ Partial Public Class MainForm
     ''' Every display box hands focus back to txbPVSN with the caret at the end, so typed input
     ''' always appends there and never lands in a display field.
     ''' </summary>
-    Private Sub txbReFreq_GotFocus(sender As Object, e As EventArgs) Handles txbDayCount.GotFocus, txbReCValue.GotFocus, txbReOrder.GotFocus, txbRePower.GotFocus, txbReMotor.GotFocus, txbReFreq.GotFocus, txbReGrade.GotFocus, txbReSerial.GotFocus, txbReTest.GotFocus, txbReInput.GotFocus, txbFailCount.GotFocus, txbSucCount.GotFocus, txbAllCount.GotFocus, txbTDNum.GotFocus, txbTDFreq.GotFocus, txbTDStep.GotFocus, txbTDIDate.GotFocus, txbTDPower.GotFocus, txbTDDepth.GotFocus, txbTDGrade.GotFocus, txbPDVersion.GotFocus, txbPDCP.GotFocus, txbPDAgency.GotFocus, txbPDCC.GotFocus, txbPDType.GotFocus, txbPDModel.GotFocus, txbPDNum.GotFocus, txbPDColor.GotFocus
+    Private Sub DisplayBox_GotFocus(sender As Object, e As EventArgs) Handles txbDayCount.GotFocus, txbReCValue.GotFocus, txbReOrder.GotFocus, txbRePower.GotFocus, txbReMotor.GotFocus, txbReFreq.GotFocus, txbReGrade.GotFocus, txbReSerial.GotFocus, txbReTest.GotFocus, txbReInput.GotFocus, txbFailCount.GotFocus, txbSucCount.GotFocus, txbAllCount.GotFocus, txbTDNum.GotFocus, txbTDFreq.GotFocus, txbTDStep.GotFocus, txbTDIDate.GotFocus, txbTDPower.GotFocus, txbTDDepth.GotFocus, txbTDGrade.GotFocus, txbPDVersion.GotFocus, txbPDCP.GotFocus, txbPDAgency.GotFocus, txbPDCC.GotFocus, txbPDType.GotFocus, txbPDModel.GotFocus, txbPDNum.GotFocus, txbPDColor.GotFocus
         txbPVSN.Focus()
         txbPVSN.Select(txbPVSN.Text.Length, 0)
     End Sub
@@ -134,7 +134,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub cboPDInfo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboPDInfo.SelectedIndexChanged
-        Dim WorkSpace As String = cboPDInfo.SelectedIndex
+        Dim SetupRow As Integer = cboPDInfo.SelectedIndex
         TimerFalse()
         ' Setting SelectedIndex to -1 in LoadExitReset also raises this event. TimerFalse still
         ' runs before the early exit.
@@ -142,34 +142,34 @@ Partial Public Class MainForm
         ' The combo index is used as the grid row index, so the combo list must stay in grid row
         ' order. Only cells 0 to 4 are checked for empty text here; colour goes through ColorSet,
         ' where True means bad data.
-        If (dgvDataSet.Rows(WorkSpace).Cells(0).Value = "" Or
-            dgvDataSet.Rows(WorkSpace).Cells(1).Value = "" Or
-            dgvDataSet.Rows(WorkSpace).Cells(2).Value = "" Or
-            dgvDataSet.Rows(WorkSpace).Cells(3).Value = "" Or
-            dgvDataSet.Rows(WorkSpace).Cells(4).Value = "") Then
+        If (dgvDataSet.Rows(SetupRow).Cells(0).Value = "" Or
+            dgvDataSet.Rows(SetupRow).Cells(1).Value = "" Or
+            dgvDataSet.Rows(SetupRow).Cells(2).Value = "" Or
+            dgvDataSet.Rows(SetupRow).Cells(3).Value = "" Or
+            dgvDataSet.Rows(SetupRow).Cells(4).Value = "") Then
             MsgBox("존재하지 않는 데이터가 존재합니다. 설정에서 확인하여 주십시오.", MsgBoxStyle.Critical)
         Else
-            If (ColorSet(WorkSpace)) Then
+            If (ColorSet(SetupRow)) Then
                 MsgBox("잘못된 데이터를 불러왔습니다. 설정에서 확인하여 주십시오.", MsgBoxStyle.Critical)
             Else
-                ClassCode = dgvDataSet.Rows(WorkSpace).Cells(6).Value
+                ClassCode = dgvDataSet.Rows(SetupRow).Cells(6).Value
                 With txbPDModel
-                    .Text = dgvDataSet.Rows(WorkSpace).Cells(1).Value
+                    .Text = dgvDataSet.Rows(SetupRow).Cells(1).Value
                     .Font = New Font("함초롱바탕", 26, FontStyle.Bold)
                     .ForeColor = Color.Blue
                 End With
                 With txbPDType
-                    .Text = dgvDataSet.Rows(WorkSpace).Cells(2).Value
+                    .Text = dgvDataSet.Rows(SetupRow).Cells(2).Value
                     .Font = New Font("함초롱바탕", 26, FontStyle.Bold)
                     .ForeColor = Color.Blue
                 End With
                 With txbPDCC
-                    .Text = dgvDataSet.Rows(WorkSpace).Cells(3).Value
+                    .Text = dgvDataSet.Rows(SetupRow).Cells(3).Value
                     .Font = New Font("함초롱바탕", 26, FontStyle.Bold)
                     .ForeColor = Color.Blue
                 End With
                 With txbPDAgency
-                    .Text = dgvDataSet.Rows(WorkSpace).Cells(4).Value
+                    .Text = dgvDataSet.Rows(SetupRow).Cells(4).Value
                     .Font = New Font("함초롱바탕", 26, FontStyle.Bold)
                     .ForeColor = Color.Blue
                 End With
@@ -181,7 +181,7 @@ Partial Public Class MainForm
                     .ForeColor = Color.Blue
                 End With
                 With txbPDColor
-                    .Text = dgvDataSet.Rows(WorkSpace).Cells(5).Value
+                    .Text = dgvDataSet.Rows(SetupRow).Cells(5).Value
                     .Font = New Font("함초롱바탕", 26, FontStyle.Bold)
                     .ForeColor = Color.Blue
                 End With

@@ -557,18 +557,18 @@ TimerFin:
         ' descending string sort returns the highest one. This returns the last issued code, not
         ' the next one.
         DBCmd = "SELECT Ct_SN FROM " & ApplyCartDB & " WHERE Ct_Manufacture_Year = " & Format(Now, "yy") & " AND Ct_Manufacture_Month = " & Format(Now, "MM") & " AND Ct_SN IS not NULL AND Ct_SN LIKE '" & SqlString(SerialPre) & "%' ORDER BY Ct_SN DESC LIMIT 1"
-        Dim RecivePoint As String = DBQueryScalar(DBCmd)
-        If RecivePoint = "False" Then
+        Dim ReceivePoint As String = DBQueryScalar(DBCmd)
+        If ReceivePoint = "False" Then
             Return "FAIL"
         End If
 
         ' With no prior code, or one not 6 characters long, numbering restarts from the prefix
         ' plus "0000". For example, prefix "A3" gives "A30000".
-        If RecivePoint = "" Or Not RecivePoint.Length = 6 Then
-            RecivePoint = SerialPre & "0000"
+        If ReceivePoint = "" Or Not ReceivePoint.Length = 6 Then
+            ReceivePoint = SerialPre & "0000"
         End If
 
-        Return RecivePoint
+        Return ReceivePoint
     End Function
 
     Private Function TDStepCheck(TDName As String) As String

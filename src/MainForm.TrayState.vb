@@ -151,7 +151,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub btnTraySetting_Click(sender As Object, e As EventArgs) Handles btnTraySetting.Click
 
         TraySerialSetting()
 
@@ -163,14 +163,14 @@ Partial Public Class MainForm
 
             RichTextBox1.Visible = True
 
-            Button1.Visible = True
+            btnTraySetting.Visible = True
             Button2.Visible = True
 
         Else
 
             RichTextBox1.Visible = False
 
-            Button1.Visible = False
+            btnTraySetting.Visible = False
             Button2.Visible = False
 
         End If

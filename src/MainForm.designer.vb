@@ -11,7 +11,7 @@ Partial Class MainForm
         Me.pnMain = New System.Windows.Forms.Panel()
         Me.pnSerial = New System.Windows.Forms.Panel()
         Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnTraySetting = New System.Windows.Forms.Button()
         Me.RichTextBox1 = New System.Windows.Forms.RichTextBox()
         Me.btnEnter = New System.Windows.Forms.Button()
         Me.txbPVSN = New System.Windows.Forms.TextBox()
@@ -366,7 +366,7 @@ Partial Class MainForm
         'pnSerial
         '
         Me.pnSerial.Controls.Add(Me.Button2)
-        Me.pnSerial.Controls.Add(Me.Button1)
+        Me.pnSerial.Controls.Add(Me.btnTraySetting)
         Me.pnSerial.Controls.Add(Me.RichTextBox1)
         Me.pnSerial.Controls.Add(Me.btnEnter)
         Me.pnSerial.Controls.Add(Me.txbPVSN)
@@ -386,15 +386,15 @@ Partial Class MainForm
         Me.Button2.UseVisualStyleBackColor = True
         Me.Button2.Visible = False
         '
-        'Button1
+        'btnTraySetting
         '
-        Me.Button1.Location = New System.Drawing.Point(176, 9)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(127, 45)
-        Me.Button1.TabIndex = 121
-        Me.Button1.Text = "Button1"
-        Me.Button1.UseVisualStyleBackColor = True
-        Me.Button1.Visible = False
+        Me.btnTraySetting.Location = New System.Drawing.Point(176, 9)
+        Me.btnTraySetting.Name = "btnTraySetting"
+        Me.btnTraySetting.Size = New System.Drawing.Size(127, 45)
+        Me.btnTraySetting.TabIndex = 121
+        Me.btnTraySetting.Text = "Button1"
+        Me.btnTraySetting.UseVisualStyleBackColor = True
+        Me.btnTraySetting.Visible = False
         '
         'RichTextBox1
         '

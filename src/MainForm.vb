@@ -136,7 +136,7 @@ Partial Public Class MainForm
     Friend WithEvents txbTrayMax As TextBox
     Friend WithEvents lbTrayNow As Label
     Friend WithEvents txbTrayMin As TextBox
-    Friend WithEvents Button1 As Button
+    Friend WithEvents btnTraySetting As Button
     Friend WithEvents pnSerialCheck As Panel
     Friend WithEvents nudSerialCheck As NumericUpDown
     Friend WithEvents lbSerialCheck As Label

@@ -5,9 +5,9 @@ Module mySQLModule
 
     ' The database account comes from the settings DataBaseUser and DataBasePassword (App.config).
     Dim UserName As String = My.Settings.DataBaseUser
-    Dim UserPasswrod As String = My.Settings.DataBasePassword
+    Dim UserPassword As String = My.Settings.DataBasePassword
     Dim DataBaseName As String = "telranorOrderTestDB"
-    Dim Conn As String = "Server=" + My.Settings.ServerAddress + ";" + "DataBase=" + DataBaseName + ";" + "user=" + UserName + ";" + "password=" + UserPasswrod + ";"
+    Dim Conn As String = "Server=" + My.Settings.ServerAddress + ";" + "DataBase=" + DataBaseName + ";" + "user=" + UserName + ";" + "password=" + UserPassword + ";"
     ''' <summary>
     ''' All helpers share this one connection, command and reader, so only one query can run at a
     ''' time.
@@ -118,7 +118,7 @@ Module mySQLModule
     Public Function DBQueryReader(cmdStr As String) As Integer
         Dim sqlDataState As Boolean = True
         Dim DataCount As UInt64
-        Dim DataCountTemp As Integer
+        Dim ColumnCount As Integer
 
         Dim DataType As String
         Dim DataTemp As Object
@@ -128,19 +128,19 @@ Module mySQLModule
             sqlCmd.Connection = sqlCon
 
             sqlData = sqlCmd.ExecuteReader
-            DataCountTemp = sqlData.FieldCount
+            ColumnCount = sqlData.FieldCount
 
             Do Until sqlData.Read = False
                 If sqlDataState Then
                     ' The first row allocates FieldCount slots, and each later row adds FieldCount
                     ' more.
-                    ReDim sqlDataQuery(DataCountTemp - 1)
+                    ReDim sqlDataQuery(ColumnCount - 1)
                     sqlDataState = False
                 Else
-                    ReDim Preserve sqlDataQuery(UBound(sqlDataQuery) + DataCountTemp)
+                    ReDim Preserve sqlDataQuery(UBound(sqlDataQuery) + ColumnCount)
                 End If
 
-                For i = 0 To (DataCountTemp - 1) Step 1
+                For i = 0 To (ColumnCount - 1) Step 1
                     DataType = sqlData.GetDataTypeName(i)
                     If DataType = "DATE" AndAlso Not sqlData.IsDBNull(i) Then
                         DataTemp = sqlData.GetDateTime(i)

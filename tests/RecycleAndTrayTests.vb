@@ -62,14 +62,14 @@ Public Class RecycleAndTrayTests
                  Dim main As MainForm = Login()
                  main.cboPDInfo.SelectedIndex = 0
                  main.ckbManager.Checked = True
-                 Assert.True(main.Button1.Visible And main.RichTextBox1.Visible)
-                 main.Button1.PerformClick()
+                 Assert.True(main.btnTraySetting.Visible And main.RichTextBox1.Visible)
+                 main.btnTraySetting.PerformClick()
                  Assert.Equal({"110001", "110005", "110001"}, {main.txbTrayMin.Text, main.txbTrayMax.Text, main.txbNowNum.Text})
 
                  main.ckbAutoFunc.Checked = True
                  main.btnTrayEnd.PerformClick()
                  Assert.Equal("1/1/1", Sql("SELECT CONCAT_WS('/', Tray1State, Tray3State, Tray5State) FROM telranorTesterDB.telranorInfoRegStateTbl"))
-                 main.Button1.PerformClick()
+                 main.btnTraySetting.PerformClick()
                  Assert.Equal({"110006", "110010", "110006"}, {main.txbTrayMin.Text, main.txbTrayMax.Text, main.txbNowNum.Text})
              End Sub)
     End Sub
