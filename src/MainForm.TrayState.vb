@@ -136,9 +136,9 @@ Partial Public Class MainForm
         Next
 
         DBCmd = "SELECT " & DBCmd & " FROM telranorTesterDB.telranorInfoRegStateTbl " &
-                "WHERE UserID= '" & SqlEscape(IDName) & "' AND ModelNum = '" & SqlEscape(ModelCode) &
-                "' AND TypeNum = '" & SqlEscape(TypeCode) & "' AND ColorNum = '" & SqlEscape(ColorCode) &
-                "' AND UsageNum = '" & SqlEscape(ClassCode) &
+                "WHERE UserID= '" & SqlString(IDName) & "' AND ModelNum = '" & SqlString(ModelCode) &
+                "' AND TypeNum = '" & SqlString(TypeCode) & "' AND ColorNum = '" & SqlString(ColorCode) &
+                "' AND UsageNum = '" & SqlString(ClassCode) &
                 "' AND CreateYear = '" & NowYear &
                 "' AND CreateMonth = '" & NowMonth & "'"
 
@@ -214,9 +214,9 @@ Partial Public Class MainForm
 
         DBCmd = "UPDATE telranorTesterDB.telranorInfoRegStateTbl " &
                 "SET " & DBCmd &
-                " WHERE UserID= '" & SqlEscape(IDName) & "' AND ModelNum = '" & SqlEscape(ModelCode) &
-                "' AND TypeNum = '" & SqlEscape(TypeCode) & "' AND ColorNum = '" & SqlEscape(ColorCode) &
-                "' AND UsageNum = '" & SqlEscape(ClassCode) &
+                " WHERE UserID= '" & SqlString(IDName) & "' AND ModelNum = '" & SqlString(ModelCode) &
+                "' AND TypeNum = '" & SqlString(TypeCode) & "' AND ColorNum = '" & SqlString(ColorCode) &
+                "' AND UsageNum = '" & SqlString(ClassCode) &
                 "' AND CreateYear = '" & NowYear &
                 "' AND CreateMonth = '" & NowMonth & "'"
 
@@ -248,9 +248,9 @@ Partial Public Class MainForm
 
         '전송 문자열 초기화
         DBCmd = "SELECT COUNT(UserID) FROM telranorTesterDB.telranorInfoRegStateTbl " &
-                "WHERE UserID= '" & SqlEscape(IDName) & "' AND ModelNum = '" & SqlEscape(ModelCode) &
-                "' AND TypeNum = '" & SqlEscape(TypeCode) & "' AND ColorNum = '" & SqlEscape(ColorCode) &
-                "' AND UsageNum = '" & SqlEscape(ClassCode) &
+                "WHERE UserID= '" & SqlString(IDName) & "' AND ModelNum = '" & SqlString(ModelCode) &
+                "' AND TypeNum = '" & SqlString(TypeCode) & "' AND ColorNum = '" & SqlString(ColorCode) &
+                "' AND UsageNum = '" & SqlString(ClassCode) &
                 "' AND CreateYear = '" & NowYear &
                 "' AND CreateMonth = '" & NowMonth & "'"
 
@@ -267,21 +267,6 @@ Partial Public Class MainForm
             Return False
 
         End If
-
-    End Function
-
-    ''' <summary>
-    ''' Query문에 들어갈 문자열 값 처리
-    ''' </summary>
-    Private Function SqlEscape(ByVal value As String) As String
-
-        If value Is Nothing Then
-            ' Nothing is returned unchanged and becomes an empty string when concatenated into the
-            ' query.
-            Return value
-        End If
-
-        Return MySql.Data.MySqlClient.MySqlHelper.EscapeString(value)
 
     End Function
 

@@ -286,14 +286,6 @@ ReCmdWriteProcess:
 
     End Sub
 
-    'SQL 문자열 값 이스케이프
-    Private Function EscapeSqlText(value As String) As String
-        If value Is Nothing Then Return value
-        ' Backslashes and single quotes are doubled for MySQL string literals, so O'K\1 becomes
-        ' O''K\\1.
-        Return value.Replace("\", "\\").Replace("'", "''")
-    End Function
-
     Private Function TDSearch(SearchData As String) As Boolean
         '필요 파라미터 :  
         '   DBCmd 전처리 이용
@@ -306,7 +298,7 @@ ReCmdWriteProcess:
             DBCmd = "SELECT " _
                     & "TestStep,Ct_Power,Ct_Motor_Lv,PV_SN,PV_Date,PV_Frequency,QC_Date,QC_Capacitor,QC_Grade" _
                     & " FROM " & ApplyCartDB _
-                    & " WHERE PV_SN = '" & EscapeSqlText(SearchData) & "'"
+                    & " WHERE PV_SN = '" & SqlString(SearchData) & "'"
             ' The column order fixes the TDData indexes. Index 0 is TestStep, which
             ' TestStepParsing and btnReDel both read. A zero result is treated as no matching row.
             If DBQueryReader(DBCmd) <> 0 Then
@@ -332,9 +324,9 @@ ReCmdWriteProcess:
         Try
             '측정 시작일 경우 아래 실행 - TD 데이터 존재 확인
             If TDUseCompare = True Then
-                DBCmd = "SELECT COUNT(NUMBER) FROM " & ApplyCartDB & " WHERE PV_SN = '" & EscapeSqlText(SearchData) & "'"
+                DBCmd = "SELECT COUNT(NUMBER) FROM " & ApplyCartDB & " WHERE PV_SN = '" & SqlString(SearchData) & "'"
             Else
-                DBCmd = "SELECT COUNT(NUMBER) FROM " & ApplyNonTDDB & " WHERE PV_SN = '" & EscapeSqlText(SearchData) & "'"
+                DBCmd = "SELECT COUNT(NUMBER) FROM " & ApplyNonTDDB & " WHERE PV_SN = '" & SqlString(SearchData) & "'"
             End If
             ' CShort throws above 32767, and that is caught and reported as an error.
             Dim ExistCount As Short = CShort(DBQueryScalar(DBCmd))
@@ -523,10 +515,10 @@ BehindError:
     ''' success.
     ''' </summary>
     Private Function TestDelete(DBTable As String) As Boolean
-        DBCmd = "SELECT COUNT(PV_SN) FROM " & DBTable & " WHERE PV_SN = '" & EscapeSqlText(SerialNum) & "'"
+        DBCmd = "SELECT COUNT(PV_SN) FROM " & DBTable & " WHERE PV_SN = '" & SqlString(SerialNum) & "'"
         Dim SearchCount As Short = CShort(DBQueryScalar(DBCmd))
         If SearchCount > 0 Then
-            DBCmd = "DELETE FROM " & DBTable & " WHERE PV_SN = '" & EscapeSqlText(SerialNum) & "' "
+            DBCmd = "DELETE FROM " & DBTable & " WHERE PV_SN = '" & SqlString(SerialNum) & "' "
             If DBCommand(DBCmd) Then
                 Return False
             Else
@@ -548,7 +540,7 @@ BehindError:
                 & "Ct_Max_ShotCnt = NULL, Ct_Remain_ShotCnt = NULL, P0_Date = NULL, P0_Time = NULL, P0_Model = NULL, " _
                 & "P0_Type = NULL, P1_Date = NULL, P1_Time = NULL, P1_Model = NULL, P1_CartType = NULL, P1_Frequency = NULL, P3_DateTime = NULL, LastQC_Date = NULL,LastQC_Time = NULL, " _
                 & "Delete_Date = '" & NowDate & "', Delete_Time = '" & NowTime & "', Delete_TestStep = '" & TDData(0) & "'" _
-                & " WHERE PV_SN = '" & EscapeSqlText(SerialNum) & "'"
+                & " WHERE PV_SN = '" & SqlString(SerialNum) & "'"
 
 
         If DBCommand(DBCmd) = False Then
