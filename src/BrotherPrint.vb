@@ -98,12 +98,10 @@ Module BrotherPrint
     Public Sub List_Refresh(ApplyDgv As DataGridView)
         Dim PrinterList As New ArrayList(PrinterSettings.InstalledPrinters)
         PrinterList.Sort()
-        Dim Printer As String
         ' Clearing first keeps repeated refreshes from appending duplicate rows.
         ApplyDgv.Rows.Clear()
         For PrintNum As Integer = 0 To PrinterList.Count - 1
-            Printer = PrinterList(PrintNum).ToString
-            ApplyDgv.Rows.Add(Printer)
+            ApplyDgv.Rows.Add(PrinterList(PrintNum).ToString)
         Next
     End Sub
 End Module

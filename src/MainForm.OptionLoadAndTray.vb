@@ -213,15 +213,12 @@ Partial Public Class MainForm
     End Sub
     Private Function OpenFile() As String
         Dim OFData As New OpenFileDialog
-        Dim DialogResult As DialogResult
 
         OFData.Title = "라벨 파일 주소 불러오기"
         OFData.FileName = ""
         OFData.Filter = "라벨 파일(*.lbx) | *.lbx"
 
-        DialogResult = OFData.ShowDialog()
-
-        If DialogResult = Windows.Forms.DialogResult.OK Then
+        If OFData.ShowDialog() = DialogResult.OK Then
             Return OFData.FileName
         Else
             Return "fail"
@@ -287,7 +284,6 @@ Partial Public Class MainForm
 
     Private Sub NowRegCheck()
         Try
-            Dim mySQLNum As Integer
             Dim TempData(2) As String
 
             dgvNowReg.Rows.Clear()
@@ -295,13 +291,11 @@ Partial Public Class MainForm
                     "FROM " + ApplyCartDB + " WHERE TestStep > '30' ORDER BY P3_DateTime DESC LIMIT " & 5 & ""
 
             If DBQueryReader(DBCmd) Then
-                mySQLNum = 0
                 For i = 0 To sqlDataQuery.Length - 1
-                    TempData(i Mod 3) = sqlDataQuery(mySQLNum)
+                    TempData(i Mod 3) = sqlDataQuery(i)
                     If i Mod 3 = 2 Then
                         dgvNowReg.Rows.Add(TempData)
                     End If
-                    mySQLNum += 1
                 Next
             End If
         Catch ex As Exception
@@ -349,7 +343,6 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub TraySerialSetting()
-        Dim TrayPass As Boolean = False
         Dim TraySetSuccess As Boolean = False
 
         Dim NowYear As Short = Format(Now, "yy")
@@ -359,8 +352,7 @@ Partial Public Class MainForm
 
         If BeforeTrayData(NowYear, NowMonth) Then
             If BeforeTrayLoad(NowYear, NowMonth) Then
-                TrayPass = BeforeTrayState()
-                If Not TrayPass Then
+                If Not BeforeTrayState() Then
                     TraySetSuccess = True
                 End If
             Else
@@ -432,10 +424,7 @@ Partial Public Class MainForm
     End Function
 
     Private Function MAXResultSetting(MinResult As String, NowYear As Short, NowMonth As Short) As Boolean
-        Dim Success As Boolean
         Dim TrayMax As Int32 = Convert.ToInt32(nudTray.Value - 1)
-        Dim ChangeYear As String = Format(Now, "yy")
-        Dim ChangeMonth As String = Format(Now, "MM")
 
         ReDim TrayData(1, TrayMax)
 
@@ -444,7 +433,6 @@ Partial Public Class MainForm
         End If
 
         For i = 0 To TrayMax
-            Success = False
             TrayData(0, i) = MinResult
             TrayData(1, i) = "0"
             If TrayDataUpdate(i, NowYear, NowMonth) Then

@@ -407,7 +407,6 @@ TimerFin:
     End Sub
 
     Private Function TraySuccess() As Boolean
-        Dim TrayNum As Boolean = False
         Dim TraySpot As Short
 
         ' Scans row 0 of TrayData for the current tray number. It returns True on the first
@@ -423,7 +422,7 @@ TimerFin:
             End If
         Next
 
-        Return TrayNum
+        Return False
     End Function
 
     Public Sub PrintFunc()

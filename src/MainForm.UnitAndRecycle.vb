@@ -44,15 +44,13 @@ Partial Public Class MainForm
     ''' whatever PollingReceiveData returns on timeout or a closed port.
     ''' </summary>
     Private Function ShotSearch() As String
-        Dim ReturnVal As String = "-1"
         tmpCmdMessage = "[" & "shotconf" & "]" & vbCrLf
         If SendData(tmpCmdMessage) = True Then '데이터 전송
             '실패
             Return "False"
         Else
             '회신 대기
-            ReturnVal = PollingReceiveData(1500)
-            Return ReturnVal
+            Return PollingReceiveData(1500)
         End If
     End Function
 
@@ -130,46 +128,36 @@ Partial Public Class MainForm
                     Select Case CommandTemp
                         Case "dsfwver"
                             '파라미터 : 1개
-                            CommandTemp = ParsingCommandTemp(1)
-                            ParsingData = CommandTemp
+                            ParsingData = ParsingCommandTemp(1)
                         Case "freqconf"
                             '파라미터 : 1개
-                            CommandTemp = ParsingCommandTemp(1)
-                            ParsingData = CommandTemp
+                            ParsingData = ParsingCommandTemp(1)
                         Case "settdcnf"
                             '파라미터 : 2개
-                            CommandTemp = ParsingCommandTemp(1) + "," + ParsingCommandTemp(2)
-                            ParsingData = CommandTemp
+                            ParsingData = ParsingCommandTemp(1) + "," + ParsingCommandTemp(2)
                         Case "wrsconf1"
                             '파라미터 : 5개
-                            CommandTemp = ParsingCommandTemp(1) + "," + ParsingCommandTemp(2) + "," + ParsingCommandTemp(3) + "," + ParsingCommandTemp(4) + "," + ParsingCommandTemp(5)
-                            ParsingData = CommandTemp
+                            ParsingData = ParsingCommandTemp(1) + "," + ParsingCommandTemp(2) + "," + ParsingCommandTemp(3) + "," + ParsingCommandTemp(4) + "," + ParsingCommandTemp(5)
 
                         Case "settdsn"
                             '파라미터 : 1개
-                            CommandTemp = ParsingCommandTemp(1)
-                            ParsingData = CommandTemp
+                            ParsingData = ParsingCommandTemp(1)
                         Case "resetinf"
                             '파라미터 : 1개
-                            CommandTemp = ParsingCommandTemp(1)
-                            ParsingData = CommandTemp
+                            ParsingData = ParsingCommandTemp(1)
                         Case "rdsconf1"
                             '파라미터 : 5개
-                            CommandTemp = ParsingCommandTemp(1) + "," + ParsingCommandTemp(2) + "," + ParsingCommandTemp(3) + "," + ParsingCommandTemp(4) + "," + ParsingCommandTemp(5)
-                            ParsingData = CommandTemp
+                            ParsingData = ParsingCommandTemp(1) + "," + ParsingCommandTemp(2) + "," + ParsingCommandTemp(3) + "," + ParsingCommandTemp(4) + "," + ParsingCommandTemp(5)
 
                         Case "shotconf"
                             '파라미터 : 1개
-                            CommandTemp = ParsingCommandTemp(1)
-                            ParsingData = CommandTemp
+                            ParsingData = ParsingCommandTemp(1)
                         Case "setdepth"
                             '파라미터 : 1개
-                            CommandTemp = ParsingCommandTemp(1)
-                            ParsingData = CommandTemp
+                            ParsingData = ParsingCommandTemp(1)
                         Case "setmotor"
                             '파라미터 : 5개
-                            CommandTemp = ParsingCommandTemp(1) + "," + ParsingCommandTemp(2) + "," + ParsingCommandTemp(3) + "," + ParsingCommandTemp(4) + "," + ParsingCommandTemp(5)
-                            ParsingData = CommandTemp
+                            ParsingData = ParsingCommandTemp(1) + "," + ParsingCommandTemp(2) + "," + ParsingCommandTemp(3) + "," + ParsingCommandTemp(4) + "," + ParsingCommandTemp(5)
 
                         Case Else
                             ParsingData = "Else"
@@ -342,19 +330,14 @@ ReCmdWriteProcess:
     End Function
 
     Private Sub StepReset()
-        Dim tmpTextBox As TextBox
         For i As Integer = 0 To 8
             TDData(i) = String.Empty
-            tmpTextBox = TDDataTxb(i)
-            tmpTextBox.Text = "대기"
-            tmpTextBox.BackColor = Color.White
-            tmpTextBox = Nothing
+            TDDataTxb(i).Text = "대기"
+            TDDataTxb(i).BackColor = Color.White
         Next
-        tmpTextBox = txbPDNum
-        tmpTextBox.Text = "대기"
-        tmpTextBox.Font = New Font("함초롱바탕", 48, FontStyle.Bold)
-        tmpTextBox.ForeColor = Color.Black
-        tmpTextBox = Nothing
+        txbPDNum.Text = "대기"
+        txbPDNum.Font = New Font("함초롱바탕", 48, FontStyle.Bold)
+        txbPDNum.ForeColor = Color.Black
 
     End Sub
 
@@ -365,43 +348,30 @@ ReCmdWriteProcess:
         ' Product fields are cleared only in mode 0. In other modes only the TD step boxes are
         ' reset.
         If NowMode = 0 Then
-            Dim tmpTextBox As TextBox
-            tmpTextBox = txbPDModel
-            tmpTextBox.Text = "대기"
-            tmpTextBox.BackColor = Color.White
-            tmpTextBox.ForeColor = Color.Black
-            tmpTextBox = Nothing
+            txbPDModel.Text = "대기"
+            txbPDModel.BackColor = Color.White
+            txbPDModel.ForeColor = Color.Black
 
 
-            tmpTextBox = txbPDType
-            tmpTextBox.Text = "대기"
-            tmpTextBox.BackColor = Color.White
-            tmpTextBox.ForeColor = Color.Black
-            tmpTextBox = Nothing
+            txbPDType.Text = "대기"
+            txbPDType.BackColor = Color.White
+            txbPDType.ForeColor = Color.Black
 
-            tmpTextBox = txbPDCC
-            tmpTextBox.Text = "대기"
-            tmpTextBox.BackColor = Color.White
-            tmpTextBox.ForeColor = Color.Black
-            tmpTextBox = Nothing
+            txbPDCC.Text = "대기"
+            txbPDCC.BackColor = Color.White
+            txbPDCC.ForeColor = Color.Black
 
-            tmpTextBox = txbPDAgency
-            tmpTextBox.Text = "대기"
-            tmpTextBox.BackColor = Color.White
-            tmpTextBox.ForeColor = Color.Black
-            tmpTextBox = Nothing
+            txbPDAgency.Text = "대기"
+            txbPDAgency.BackColor = Color.White
+            txbPDAgency.ForeColor = Color.Black
 
-            tmpTextBox = txbPDCP
-            tmpTextBox.Text = "대기"
-            tmpTextBox.BackColor = Color.White
-            tmpTextBox.ForeColor = Color.Black
-            tmpTextBox = Nothing
+            txbPDCP.Text = "대기"
+            txbPDCP.BackColor = Color.White
+            txbPDCP.ForeColor = Color.Black
 
-            tmpTextBox = txbPDColor
-            tmpTextBox.Text = "대기"
-            tmpTextBox.BackColor = Color.White
-            tmpTextBox.ForeColor = Color.Black
-            tmpTextBox = Nothing
+            txbPDColor.Text = "대기"
+            txbPDColor.BackColor = Color.White
+            txbPDColor.ForeColor = Color.Black
 
             cboPDInfo.SelectedIndex = -1
             cboPDInfo.Text = "SELECT!"
