@@ -52,7 +52,7 @@ Module BrotherPrint
             Dim doc As New bpac.Document
             Dim PrintListNum As Integer
 
-            For PrintListNum = 0 To CInt(PrintList.maxPrint - 1)
+            For PrintListNum = 0 To PrintList.maxPrint - 1
                 If PrintActive(PrintListNum) = True Then
                     If PrintState_Check(PrintName(PrintListNum)) = True Then
                         doc.Open(PrintAddress(PrintListNum))
@@ -60,12 +60,12 @@ Module BrotherPrint
                             ' Cases 0, 1 and 2 follow BoxCode, Warranty and ProdLabel; the
                             ' warranty label fills only its text object.
                             Select Case PrintListNum
-                                Case CInt(0)
+                                Case PrintList.BoxCode
                                     doc.GetObject(PrintUseCode(PrintListNum)).Text = PrintText
                                     doc.GetObject(PrintUseText(PrintListNum)).Text = PrintText
-                                Case CInt(1)
+                                Case PrintList.Warranty
                                     doc.GetObject(PrintUseText(PrintListNum)).Text = PrintText
-                                Case CInt(2)
+                                Case PrintList.ProdLabel
                                     doc.GetObject(PrintUseCode(PrintListNum)).Text = PrintText
                                     doc.GetObject(PrintUseText(PrintListNum)).Text = PrintText
                                     ' Year and zero-padded month joined by a dot, in yyyy.MM form.

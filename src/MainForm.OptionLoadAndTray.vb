@@ -20,7 +20,7 @@ Partial Public Class MainForm
 
                 If Not SaveData = "" Then
                     Select Case LoadType
-                        Case 0
+                        Case SaveList.Info
                             Dim TempLine As String
                             Dim TempGrid() As Object
 
@@ -43,7 +43,7 @@ Partial Public Class MainForm
                                 Next
                                 LoadExitReset()
                             End If
-                        Case 1
+                        Case SaveList.Config
                             For i = 0 To UBound(Split(SaveData, "|")) - 1
                                 TempData = Mid(SaveData, 1, InStr(SaveData, "|") - 1)
                                 SaveData = Mid(SaveData, InStr(SaveData, "|") + 1, SaveData.Length)
@@ -77,9 +77,9 @@ Partial Public Class MainForm
                                         End If
                                     Case 3
                                         Select Case TempData
-                                            Case 0
+                                            Case ModeList.Prod_Input
                                                 rdbPD2.Checked = True
-                                            Case 1
+                                            Case ModeList.TDRecycle
                                                 rdbRecycle.Checked = True
                                             Case Else
                                                 MsgBox("Mode Load, 잘못된 경로입니다.", vbCritical)
@@ -112,7 +112,7 @@ Partial Public Class MainForm
                                         Exit Sub
                                 End Select
                             Next
-                        Case 2
+                        Case SaveList.Print
                             For i = 0 To UBound(Split(SaveData, "|")) - 1
                                 TempData = Mid(SaveData, 1, InStr(SaveData, "|") - 1)
                                 SaveData = Mid(SaveData, InStr(SaveData, "|") + 1, SaveData.Length)
@@ -249,19 +249,19 @@ Partial Public Class MainForm
 
     Private Sub CountUpdate(OkNg As Object)
         Select Case NowMode
-            Case 0
-                CountSelect(0) += 1
+            Case ModeList.Prod_Input
+                CountSelect(CountList.Total) += 1
                 If OkNg = True Then
-                    If TDData(0) = "30" Then
-                        CountSelect(2) -= 1
+                    If TDData(SearchList.TestStep) = "30" Then
+                        CountSelect(CountList.Fail) -= 1
                     End If
-                    CountSelect(1) += 1
+                    CountSelect(CountList.Success) += 1
                 Else
-                    CountSelect(2) += 1
+                    CountSelect(CountList.Fail) += 1
                 End If
-            Case 1
+            Case ModeList.TDRecycle
                 If OkNg = True Then
-                    CountSelect(0) += 1
+                    CountSelect(CountList.Total) += 1
                 End If
             Case Else
                 MsgBox("수량 카운터 출력 잘못된 경로입니다.", vbCritical)
@@ -271,12 +271,12 @@ Partial Public Class MainForm
 
     Private Sub CountSetting()
         Select Case NowMode
-            Case 0
-                txbAllCount.Text = CountSelect(0)
-                txbSucCount.Text = CountSelect(1)
-                txbFailCount.Text = CountSelect(2)
-            Case 1
-                txbDayCount.Text = CountSelect(0)
+            Case ModeList.Prod_Input
+                txbAllCount.Text = CountSelect(CountList.Total)
+                txbSucCount.Text = CountSelect(CountList.Success)
+                txbFailCount.Text = CountSelect(CountList.Fail)
+            Case ModeList.TDRecycle
+                txbDayCount.Text = CountSelect(CountList.Total)
             Case Else
                 MsgBox("수량 카운터 출력 잘못된 경로입니다.", vbCritical)
         End Select
@@ -288,7 +288,7 @@ Partial Public Class MainForm
 
             dgvNowReg.Rows.Clear()
             DBCmd = "SELECT Product_SN,DATE_FORMAT(P3_DateTime,'%Y-%m-%d') AS d, DATE_FORMAT(P3_DateTime,'%H:%i:%s') AS t " + _
-                    "FROM " + ApplyCartDB + " WHERE TestStep > '30' ORDER BY P3_DateTime DESC LIMIT " & 5 & ""
+                    "FROM " + ApplyCartDB + " WHERE TestStep > '30' ORDER BY P3_DateTime DESC LIMIT " & LimitWhile & ""
 
             If DBQueryReader(DBCmd) Then
                 For i = 0 To sqlDataQuery.Length - 1
@@ -426,15 +426,15 @@ Partial Public Class MainForm
     Private Function MAXResultSetting(MinResult As String, NowYear As Short, NowMonth As Short) As Boolean
         Dim TrayMax As Int32 = Convert.ToInt32(nudTray.Value - 1)
 
-        ReDim TrayData(1, TrayMax)
+        ReDim TrayData(TrayDataList.maxList - 1, TrayMax)
 
         If ResetTrayData(NowYear, NowMonth) Then
             Return True
         End If
 
         For i = 0 To TrayMax
-            TrayData(0, i) = MinResult
-            TrayData(1, i) = "0"
+            TrayData(TrayDataList.NumData, i) = MinResult
+            TrayData(TrayDataList.State, i) = "0"
             If TrayDataUpdate(i, NowYear, NowMonth) Then
                 MsgBox("Tray Data를 입력하는 도중 오류가 발생하였습니다.", vbCritical)
                 Return True
@@ -457,7 +457,7 @@ Partial Public Class MainForm
     End Function
 
     Private Function TrayMaxUpdate(TrayNumber As Integer, NowYear As Short, NowMonth As Short) As Boolean
-        DBCmd = "UPDATE telranorTesterDB.telranorInfoRegStateTbl SET MaxNum = '" & TrayData(0, TrayNumber) & "' WHERE UserID = '" & IDName & "' AND ModelNum = '" & ModelCode & "' AND TypeNum = '" & TypeCode & "' AND " & "ColorNum = '" & ColorCode & "' AND UsageNum = '" & ClassCode & "' AND CreateYear = '" & NowYear & "' AND CreateMonth = '" & NowMonth & "'"
+        DBCmd = "UPDATE telranorTesterDB.telranorInfoRegStateTbl SET MaxNum = '" & TrayData(TrayDataList.NumData, TrayNumber) & "' WHERE UserID = '" & IDName & "' AND ModelNum = '" & ModelCode & "' AND TypeNum = '" & TypeCode & "' AND " & "ColorNum = '" & ColorCode & "' AND UsageNum = '" & ClassCode & "' AND CreateYear = '" & NowYear & "' AND CreateMonth = '" & NowMonth & "'"
 
         If DBCommand(DBCmd) Then
             Return True
@@ -468,7 +468,7 @@ Partial Public Class MainForm
 
     Private Function TrayDataUpdate(UpdateData As Short, NowYear As Short, NowMonth As Short) As Boolean
         Dim TempTrayNumber As String = UpdateData + 1
-        Dim TempData As String = "Tray" & TempTrayNumber & "Num = '" & TrayData(0, UpdateData) & "', Tray" & TempTrayNumber & "State = '" & TrayData(1, UpdateData) & "'"
+        Dim TempData As String = "Tray" & TempTrayNumber & "Num = '" & TrayData(TrayDataList.NumData, UpdateData) & "', Tray" & TempTrayNumber & "State = '" & TrayData(TrayDataList.State, UpdateData) & "'"
         DBCmd = "UPDATE telranorTesterDB.telranorInfoRegStateTbl SET " & TempData & " WHERE UserID = '" & IDName & "' AND ModelNum = '" & ModelCode & "' AND TypeNum = '" & TypeCode & "' AND ColorNum = '" & ColorCode & "' AND UsageNum = '" & ClassCode & "' AND CreateYear = '" & NowYear & "' AND CreateMonth = '" & NowMonth & "'"
 
         If DBCommand(DBCmd) Then

@@ -198,7 +198,7 @@ Partial Public Class MainForm
     Private Sub Print_Activate()
         ' Printer slots 0 to 2 are filled from the PrintUseCkb, PrintUseTxb and PrintUseZip arrays
         ' by the same index.
-        For i = 0 To 2
+        For i = 0 To PrintList.maxPrint - 1
             If (PrintUseCkb(i).Checked = True) Then
                 PrintActive(i) = True
             Else
@@ -208,12 +208,12 @@ Partial Public Class MainForm
             PrintAddress(i) = PrintUseZip(i).Text
         Next
         ' Slot 1 gets no code value, only text from the single value box it has.
-        PrintUseCode(0) = txbPtBox_Val1.Text
-        PrintUseCode(2) = txbPtProd_Val1.Text
+        PrintUseCode(PrintList.BoxCode) = txbPtBox_Val1.Text
+        PrintUseCode(PrintList.ProdLabel) = txbPtProd_Val1.Text
 
-        PrintUseText(0) = txbPtBox_Val2.Text
-        PrintUseText(1) = txbPtWar_Val1.Text
-        PrintUseText(2) = txbPtProd_Val2.Text
+        PrintUseText(PrintList.BoxCode) = txbPtBox_Val2.Text
+        PrintUseText(PrintList.Warranty) = txbPtWar_Val1.Text
+        PrintUseText(PrintList.ProdLabel) = txbPtProd_Val2.Text
 
         PrintUseDate = txbPtProd_Date.Text
     End Sub
@@ -319,7 +319,7 @@ Partial Public Class MainForm
         ' Each of the three files is reloaded right after its own save succeeds. When one fails,
         ' OptionChange stays set, so leaving the options panel asks again.
         Dim Saved As Boolean = True
-        For index As Integer = 0 To 2
+        For index As Integer = 0 To SaveList.MaxSave - 1
             If (OptionSave(index) = True) Then
                 OptionLoad(index)
             Else
@@ -347,7 +347,7 @@ Partial Public Class MainForm
             SavePath = SaveDir & "\" & SaveName(SaveType) & ".ini"
 
             Select Case SaveType
-                Case 0
+                Case SaveList.Info
                     Dim subData As String
                     ' Stops at Count - 2 and leaves out the last grid row. That row must be the
                     ' grid's blank entry line, or the last setup is never written.
@@ -365,13 +365,13 @@ Partial Public Class MainForm
                             dgvDataSet.Rows(index).Cells(6).Value.ToString & "|@"
                         SaveData = SaveData & subData
                     Next
-                Case 1
+                Case SaveList.Config
                     ' Fields are positional. Checked is written as True or False and the numeric
                     ' boxes as their decimal text.
                     SaveData = txbOpCompany.Text & "|" & nudPtCount.Value & "|" & cboComPort.SelectedItem & "|" &
                         NowMode & "|" & ckbOpAlto.Checked & "|" & nudTray.Value & "|" & nudSerialCheck.Value & "|"
 
-                Case 2
+                Case SaveList.Print
                     SaveData = txbPtBox_Name.Text & "|" & txbPtBox_Label.Text & "|" &
                          txbPtBox_Val1.Text & "|" & txbPtBox_Val2.Text & "|" &
                             txbPtWar_Name.Text & "|" & txbPtWar_Label.Text & "|" &

@@ -138,7 +138,7 @@ ProdFin:
         Dim TDSerial As String
 
         Select Case NowMode
-            Case 0
+            Case ModeList.Prod_Input
                 ReturnPoint = ShotSearch()
                 If Not IsNumeric(ReturnPoint) Then Exit Sub
                 If Not ckbOpAlto.Checked Then
@@ -167,8 +167,8 @@ ProdFin:
                             ErrorData = True
                             GoTo ThreadData
                         End If
-                        For i = 0 To 8
-                            If i = 0 Then
+                        For i = 0 To SearchList.maxList - 1
+                            If i = SearchList.TestStep Then
                                 TDDataTxb(i).Text = TestStepParsing()
                                 If TDDataTxb(i).Text = "NULL" Then
                                     TDDataTxb(i).BackColor = Color.Red
@@ -181,28 +181,28 @@ ProdFin:
 
                         Next
                     Else
-                        TDData(3) = TDSerial
+                        TDData(SearchList.Serial) = TDSerial
 
                         ' Without TD comparison, only the test step is looked up, by the TD
                         ' serial. The other boxes just show the placeholder text.
-                        DBCmd = "SELECT TestStep FROM " & ApplyNonTDDB & " WHERE PV_SN = '" & SqlString(TDData(3)) & "'"
-                        TDData(0) = DBQueryScalar(DBCmd)
-                        TDDataTxb(0).Text = TestStepParsing()
-                        For i = 0 To 8
-                            If Not i = 3 Then
+                        DBCmd = "SELECT TestStep FROM " & ApplyNonTDDB & " WHERE PV_SN = '" & SqlString(TDData(SearchList.Serial)) & "'"
+                        TDData(SearchList.TestStep) = DBQueryScalar(DBCmd)
+                        TDDataTxb(SearchList.TestStep).Text = TestStepParsing()
+                        For i = 0 To SearchList.maxList - 1
+                            If Not i = SearchList.Serial Then
                                 TDDataTxb(i).Text = "확인"
                             Else
-                                TDDataTxb(i).Text = TDData(3)
+                                TDDataTxb(i).Text = TDData(SearchList.Serial)
                             End If
                         Next
                     End If
                 Else
-                    TDData(3) = txbTDNum.Text
-                    For i = 0 To 8
-                        If Not i = 3 Then
+                    TDData(SearchList.Serial) = txbTDNum.Text
+                    For i = 0 To SearchList.maxList - 1
+                        If Not i = SearchList.Serial Then
                             TDDataTxb(i).Text = "확인"
                         Else
-                            TDDataTxb(i).Text = TDData(3)
+                            TDDataTxb(i).Text = TDData(SearchList.Serial)
                         End If
                     Next
                 End If
@@ -242,7 +242,7 @@ ThreadFin:
         RunTimer.Enabled = False
         If Not ckbOpAlto.Checked Then
             ' Ten characters is the same length TDCodeSearch accepts from the unit.
-            If Not txbTDNum.Text.Length = 10 Then
+            If Not txbTDNum.Text.Length = TDMaxLength Then
                 txbTDNum.BackColor = Color.Red
                 MsgBox("잘못된 TD 번호가 입력되어 있습니다. TD 번호를 재입력하여 주십시오.", MsgBoxStyle.Exclamation)
                 GoTo TimerFin
@@ -251,10 +251,10 @@ ThreadFin:
             ' Model 6 also accepts test steps 21 and 25. Every model accepts 23, 27, 30, 32 and
             ' 41. Any other step above 29 counts as already processed, and the rest count as out
             ' of order. A non-numeric step gives Val = 0, which is reported as out of order.
-            If ModelCode = 6 And (Val(TDData(0)) = 21 Or Val(TDData(0)) = 25) Then
-            ElseIf Val(TDData(0)) = 23 Or Val(TDData(0)) = 27 Or Val(TDData(0)) = 30 Or Val(TDData(0)) = 32 Or Val(TDData(0)) = 41 Then
+            If ModelCode = 6 And (Val(TDData(SearchList.TestStep)) = 21 Or Val(TDData(SearchList.TestStep)) = 25) Then
+            ElseIf Val(TDData(SearchList.TestStep)) = 23 Or Val(TDData(SearchList.TestStep)) = 27 Or Val(TDData(SearchList.TestStep)) = 30 Or Val(TDData(SearchList.TestStep)) = 32 Or Val(TDData(SearchList.TestStep)) = 41 Then
             Else
-                If Val(TDData(0)) > 29 Then
+                If Val(TDData(SearchList.TestStep)) > 29 Then
                     RunStateFunc("중복 처리", Color.Red)
                     ErrorData = True
                 Else
@@ -270,7 +270,7 @@ ThreadFin:
                 ' On a missing or failed read, the expected frequency and power are written once
                 ' and read again before they are judged.
                 If ReturnPoint = "NULL" Or ReturnPoint = "FAIL" Then
-                    FreqPowerReg(TDData(5), TDData(1))
+                    FreqPowerReg(TDData(SearchList.Frequency), TDData(SearchList.Power))
                     ReturnPoint = FreqPowerSearch()
                 End If
                 If ReturnPoint = "NULL" Then
@@ -284,15 +284,15 @@ ThreadFin:
                 ' A unit that differs is given the expected values, which are read back before
                 ' the second comparison.
                 If FreqCompare(ReturnPoint) Then
-                    FreqPowerReg(TDData(5), TDData(1))
+                    FreqPowerReg(TDData(SearchList.Frequency), TDData(SearchList.Power))
                     ReturnPoint = FreqPowerSearch()
                 End If
                 If FreqCompare(ReturnPoint) Then
                     ErrorData = True
                     GoTo TimerData
                 Else
-                    TDDataTxb(5).BackColor = Color.Green
-                    TDDataTxb(1).BackColor = Color.Green
+                    TDDataTxb(SearchList.Frequency).BackColor = Color.Green
+                    TDDataTxb(SearchList.Power).BackColor = Color.Green
                 End If
             End If
 
@@ -366,8 +366,8 @@ ThreadFin:
 
             GoTo TimerFin
 TimerErr:
-            TDDataTxb(5).BackColor = Color.Red
-            TDDataTxb(1).BackColor = Color.Red
+            TDDataTxb(SearchList.Frequency).BackColor = Color.Red
+            TDDataTxb(SearchList.Power).BackColor = Color.Red
 ' TimerErr falls through to here on purpose. A failure is counted only for data faults
 ' (ErrorData); communication faults are not counted. A counted failure sets the TD to step 30.
 TimerData:
@@ -412,7 +412,7 @@ TimerFin:
         ' Scans row 0 of TrayData for the current tray number. It returns True on the first
         ' successful update, and False when no column matches or every update fails.
         For i = 0 To TrayData.GetLength(1) - 1
-            If TrayData(0, i) = txbNowNum.Text Then
+            If TrayData(TrayDataList.NumData, i) = txbNowNum.Text Then
                 TraySpot = (i + 1)
                 ' Tray columns are 1-based, so match index i updates column Tray(i+1)State.
                 ' Val(True) is -1, so Math.Abs gives the stored value 1. Only rows for the current
@@ -439,7 +439,7 @@ TimerFin:
         ' Step 41 re-registers a returned unit. Its stored TD serial must equal the one read from
         ' the unit. Only the row with the highest ReturnCount for this serial gets the new
         ' registration date and time.
-        If TDData(0) = "41" Then
+        If TDData(SearchList.TestStep) = "41" Then
             If TDUseCompare Then
                 DBCmd = "SELECT PV_SN FROM " & ApplyCartDB & " WHERE Product_SN = '" & SqlString(SerialNum) & "'"
             Else
@@ -454,7 +454,7 @@ TimerFin:
                 Return False
             End If
 
-            If Not TDExist = TDData(3) Then
+            If Not TDExist = TDData(SearchList.Serial) Then
                 MsgBox("제품 시리얼 번호에 등록된 TD 시리얼 번호가 저장된 시리얼 번호와 다릅니다.", MsgBoxStyle.Critical)
                 Return False
             End If
@@ -630,8 +630,8 @@ TimerFin:
             Dim FreqPoint As String = Mid(FreqData, 1, InStr(FreqData, ",", CompareMethod.Binary) - 1)
             Dim PowerPoint As String = Mid(FreqData, InStr(FreqData, ",", CompareMethod.Binary) + 1, FreqData.Length)
 
-            If FreqPoint = TDData(5) Then
-                If PowerPoint = TDData(1) Then
+            If FreqPoint = TDData(SearchList.Frequency) Then
+                If PowerPoint = TDData(SearchList.Power) Then
                     Return False
                 End If
             End If
@@ -651,7 +651,7 @@ TimerFin:
         If SendData(cmdMessage) Then Return "1"
 
         ReturnPoint = PollingReceiveData(500)
-        If ReturnPoint.Length = 10 Then
+        If ReturnPoint.Length = TDMaxLength Then
             Return ReturnPoint
         End If
 

@@ -18,18 +18,18 @@ Partial Public Class MainForm
     Private Sub TrayNowState()
 
         '그룹별 최소 최대 측정수 파악
-        txbTrayMin.Text = TrayData(0, 0)
+        txbTrayMin.Text = TrayData(TrayDataList.NumData, 0)
         ' TrayData must already hold at least one tray; min and max are the first and last
         ' columns' serials.
-        txbTrayMax.Text = TrayData(0, TrayData.GetLength(1) - 1)
+        txbTrayMax.Text = TrayData(TrayDataList.NumData, TrayData.GetLength(1) - 1)
 
         'Tray 불량 파악 후 현재 시리얼 번호 출력
         For i As Integer = 0 To TrayData.GetLength(1) - 1
             ' State 0 marks an unmeasured tray; the first one found supplies the serial to show.
-            If TrayData(1, i) = 0 Then
+            If TrayData(TrayDataList.State, i) = 0 Then
 
                 '현재 측정하여야 할 시리얼 번호 디스플레이
-                txbNowNum.Text = TrayData(0, i)
+                txbNowNum.Text = TrayData(TrayDataList.NumData, i)
                 txbNowNum.BackColor = Color.White
                 ' Refresh repaints the box immediately instead of waiting for the message loop.
                 txbNowNum.Refresh()
@@ -55,12 +55,12 @@ Partial Public Class MainForm
         For i As Integer = 0 To TrayData.GetLength(1) - 1
 
             '측정 순서 번호가 비어있다면 데이터가 없으므르 False
-            If TrayData(0, i) = 0 Then
+            If TrayData(TrayDataList.NumData, i) = 0 Then
                 Return False
             End If
 
             '측정 순서 번호가 비어 있지 않지만 측정 결과값이 비어 있다면 불량으로 인식하여 True
-            If TrayData(1, i) = 0 Then
+            If TrayData(TrayDataList.State, i) = 0 Then
                 ' The first tray with a serial but a zero State counts as an earlier unfinished
                 ' tray.
                 Return True
@@ -94,13 +94,13 @@ Partial Public Class MainForm
             Dim ArraySizeReal As Integer = ((sqlDataQuery.Length / 2) - 1)
 
             'TrayData 크기 확인
-            ReDim TrayData(1, ArraySizeReal)
+            ReDim TrayData(TrayDataList.maxList - 1, ArraySizeReal)
 #End Region
 
 #Region "TrayData에 결과값 보관"
             '불량 확인
             For j As Integer = 0 To ArraySizeReal
-                For i As Integer = 0 To 1
+                For i As Integer = 0 To TrayDataList.maxList - 1
                     ' Row 0 receives TrayN Num and row 1 TrayN State, in the same order as the
                     ' SELECT column list.
                     TrayData(i, j) = sqlDataQuery(AddNum)

@@ -231,7 +231,7 @@ Partial Public Class MainForm
         DataReset()
         SerialNum = String.Empty
         '바코드 길이 판별
-        If SearchData.Length > 10 Or SearchData.Length < 9 Then
+        If SearchData.Length > TDMaxLength Or SearchData.Length < TDMinLength Then
             MsgBox("잘못된 TD 번호입니다. 인쇄된 번호를 확인하여 주십시오.", MsgBoxStyle.Exclamation)
             GoTo ReCmdWriteProcess
         End If
@@ -245,8 +245,8 @@ Partial Public Class MainForm
             GoTo ReCmdWriteProcess
         End If
         'SearchData 존재 확인 후 실행, 정상 데이터가 존재하였을 경우에만 변경사항 적용
-        For i As Integer = 0 To 8
-            If i = 0 Then
+        For i As Integer = 0 To SearchList.maxList - 1
+            If i = SearchList.TestStep Then
                 ' Box 0 shows the decoded TestStep, and an unknown code shows "NULL" in red. Boxes
                 ' 1 to 8 show the raw column values.
                 TDDataTxb(i).Text = TestStepParsing()
@@ -290,7 +290,7 @@ ReCmdWriteProcess:
             ' The column order fixes the TDData indexes. Index 0 is TestStep, which
             ' TestStepParsing and btnReDel both read. A zero result is treated as no matching row.
             If DBQueryReader(DBCmd) <> 0 Then
-                For i As Integer = 0 To 8
+                For i As Integer = 0 To SearchList.maxList - 1
                     TDData(i) = CStr(sqlDataQuery(i))
                 Next
             Else
@@ -330,7 +330,7 @@ ReCmdWriteProcess:
     End Function
 
     Private Sub StepReset()
-        For i As Integer = 0 To 8
+        For i As Integer = 0 To SearchList.maxList - 1
             TDData(i) = String.Empty
             TDDataTxb(i).Text = "대기"
             TDDataTxb(i).BackColor = Color.White
@@ -347,7 +347,7 @@ ReCmdWriteProcess:
         StepReset()
         ' Product fields are cleared only in mode 0. In other modes only the TD step boxes are
         ' reset.
-        If NowMode = 0 Then
+        If NowMode = ModeList.Prod_Input Then
             txbPDModel.Text = "대기"
             txbPDModel.BackColor = Color.White
             txbPDModel.ForeColor = Color.Black
@@ -385,7 +385,7 @@ ReCmdWriteProcess:
     ''' </summary>
     Private Function TestStepParsing() As String
 
-        Select Case TDData(0)
+        Select Case TDData(SearchList.TestStep)
             Case "11"
                 Return "TD 검사 합격"
             Case "12"
@@ -464,7 +464,7 @@ ReCmdWriteProcess:
         End If
 
         ' A TD already at step "15" was reset before, so it is not counted again.
-        If TDData(0) <> "15" Then
+        If TDData(SearchList.TestStep) <> "15" Then
             If TodayCountSet(True) = True Then
                 GoTo BehindError
             End If
@@ -509,7 +509,7 @@ BehindError:
                 & "Ct_Manufacture_Month = NULL, Ct_SN = NULL, Ct_Abroad = NULL, Ct_Agency = NULL, Ct_Frequency = NULL, " _
                 & "Ct_Max_ShotCnt = NULL, Ct_Remain_ShotCnt = NULL, P0_Date = NULL, P0_Time = NULL, P0_Model = NULL, " _
                 & "P0_Type = NULL, P1_Date = NULL, P1_Time = NULL, P1_Model = NULL, P1_CartType = NULL, P1_Frequency = NULL, P3_DateTime = NULL, LastQC_Date = NULL,LastQC_Time = NULL, " _
-                & "Delete_Date = '" & NowDate & "', Delete_Time = '" & NowTime & "', Delete_TestStep = '" & TDData(0) & "'" _
+                & "Delete_Date = '" & NowDate & "', Delete_Time = '" & NowTime & "', Delete_TestStep = '" & TDData(SearchList.TestStep) & "'" _
                 & " WHERE PV_SN = '" & SqlString(SerialNum) & "'"
 
 
@@ -531,18 +531,18 @@ BehindError:
         Select Case NowMode
             Case 0
                 If CDbl(ModelCode) = 3 Then
-                    DBCmd = "UPDATE " & ApplyPD1CntDB & " SET PD1_InfoTotalCnt = '" & CStr(CountSelect(0)) & "', PD1_InfoMaxOk = '" & CStr(CountSelect(1)) & "', PD1_InfoMaxNg = '" & CStr(CountSelect(2)) & "'" & " WHERE PD1_Date = '" & NowDate & "'"
+                    DBCmd = "UPDATE " & ApplyPD1CntDB & " SET PD1_InfoTotalCnt = '" & CStr(CountSelect(CountList.Total)) & "', PD1_InfoMaxOk = '" & CStr(CountSelect(CountList.Success)) & "', PD1_InfoMaxNg = '" & CStr(CountSelect(CountList.Fail)) & "'" & " WHERE PD1_Date = '" & NowDate & "'"
                 ElseIf CDbl(ModelCode) = 5 Then
-                    DBCmd = "UPDATE " & ApplyPD1CntDB & " SET PD1_InfoTotalCnt = '" & CStr(CountSelect(0)) & "', PD1_InfoAltoOk = '" & CStr(CountSelect(1)) & "', PD1_InfoAltoNg = '" & CStr(CountSelect(2)) & "'" & " WHERE PD1_Date = '" & NowDate & "'"
+                    DBCmd = "UPDATE " & ApplyPD1CntDB & " SET PD1_InfoTotalCnt = '" & CStr(CountSelect(CountList.Total)) & "', PD1_InfoAltoOk = '" & CStr(CountSelect(CountList.Success)) & "', PD1_InfoAltoNg = '" & CStr(CountSelect(CountList.Fail)) & "'" & " WHERE PD1_Date = '" & NowDate & "'"
                 ElseIf CDbl(ModelCode) = 6 Then
-                    DBCmd = "UPDATE " & ApplyPD1CntDB & " SET PD1_InfoTotalCnt = '" & CStr(CountSelect(0)) & "', PD1_InfoEffectOk = '" & CStr(CountSelect(1)) & "', PD1_InfoEffectNg = '" & CStr(CountSelect(2)) & "'" & " WHERE PD1_Date = '" & NowDate & "'"
+                    DBCmd = "UPDATE " & ApplyPD1CntDB & " SET PD1_InfoTotalCnt = '" & CStr(CountSelect(CountList.Total)) & "', PD1_InfoEffectOk = '" & CStr(CountSelect(CountList.Success)) & "', PD1_InfoEffectNg = '" & CStr(CountSelect(CountList.Fail)) & "'" & " WHERE PD1_Date = '" & NowDate & "'"
                 Else
                     MsgBox("수량 업데이트, 잘못된 경로입니다.", MsgBoxStyle.Critical)
                     TodayCountUpdate = True
                     Exit Function
                 End If
             Case 1
-                DBCmd = "UPDATE " & ApplyPD1CntDB & " SET PD1_RecycleCnt = '" & CStr(CountSelect(0)) & "'" & " WHERE PD1_Date = '" & NowDate & "'"
+                DBCmd = "UPDATE " & ApplyPD1CntDB & " SET PD1_RecycleCnt = '" & CStr(CountSelect(CountList.Total)) & "'" & " WHERE PD1_Date = '" & NowDate & "'"
             Case Else
                 MsgBox("수량 업데이트, 잘못된 경로입니다.", MsgBoxStyle.Critical)
                 TodayCountUpdate = True
@@ -598,7 +598,7 @@ BehindError:
 
         ' If no row exists for today, True is returned and CountSelect keeps its previous values.
         If DBQueryReader(DBCmd) <> 0 Then
-            For i As Integer = 0 To 2
+            For i As Integer = 0 To CountList.maxCount - 1
                 CountSelect(i) = CInt(sqlDataQuery(i))
             Next
         Else
