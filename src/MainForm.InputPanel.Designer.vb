@@ -67,5 +67,5 @@ Partial Class MainForm
     Friend WithEvents RunTimer As Timer
     Friend WithEvents pnOption As Panel
     Friend WithEvents gbDBServer As GroupBox
-    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents gbRowFunc As GroupBox
 End Class

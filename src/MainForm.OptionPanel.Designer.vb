@@ -28,7 +28,7 @@ Partial Class MainForm
     Friend WithEvents btnOpSave As Button
     Friend WithEvents btnOpExit As Button
     Friend WithEvents cboPDInfo As ComboBox
-    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents gbPrintSetting As GroupBox
     Friend WithEvents gbPtBox As GroupBox
     Friend WithEvents btnPtBox_Ch2 As Button
     Friend WithEvents pnPtBox_Val2 As Panel

@@ -161,7 +161,7 @@ Partial Class MainForm
         Me.ckbProdPnt = New System.Windows.Forms.CheckBox()
         Me.ckbWarPnt = New System.Windows.Forms.CheckBox()
         Me.ckbBoxPnt = New System.Windows.Forms.CheckBox()
-        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.gbPrintSetting = New System.Windows.Forms.GroupBox()
         Me.gbPrintDefault = New System.Windows.Forms.GroupBox()
         Me.pnSerialCheck = New System.Windows.Forms.Panel()
         Me.nudSerialCheck = New System.Windows.Forms.NumericUpDown()
@@ -222,7 +222,7 @@ Partial Class MainForm
         Me.dfPrintName = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.btnOpSave = New System.Windows.Forms.Button()
         Me.btnOpExit = New System.Windows.Forms.Button()
-        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
+        Me.gbRowFunc = New System.Windows.Forms.GroupBox()
         Me.btnRegADel = New System.Windows.Forms.Button()
         Me.btnRegDel = New System.Windows.Forms.Button()
         Me.gbOpReg = New System.Windows.Forms.GroupBox()
@@ -309,7 +309,7 @@ Partial Class MainForm
         Me.gbOpAlto.SuspendLayout()
         Me.gbPrintUse.SuspendLayout()
         Me.gbPrintEach.SuspendLayout()
-        Me.GroupBox1.SuspendLayout()
+        Me.gbPrintSetting.SuspendLayout()
         Me.gbPrintDefault.SuspendLayout()
         Me.pnSerialCheck.SuspendLayout()
         CType(Me.nudSerialCheck, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -333,7 +333,7 @@ Partial Class MainForm
         Me.pnPtBox_Label.SuspendLayout()
         Me.pnPtBox_Name.SuspendLayout()
         CType(Me.dgvPrinter, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.GroupBox2.SuspendLayout()
+        Me.gbRowFunc.SuspendLayout()
         Me.gbOpReg.SuspendLayout()
         Me.pnRegClass.SuspendLayout()
         Me.pnRegColor.SuspendLayout()
@@ -1842,10 +1842,10 @@ Partial Class MainForm
         Me.pnOption.Controls.Add(Me.gbManager)
         Me.pnOption.Controls.Add(Me.gbOpAlto)
         Me.pnOption.Controls.Add(Me.gbPrintUse)
-        Me.pnOption.Controls.Add(Me.GroupBox1)
+        Me.pnOption.Controls.Add(Me.gbPrintSetting)
         Me.pnOption.Controls.Add(Me.btnOpSave)
         Me.pnOption.Controls.Add(Me.btnOpExit)
-        Me.pnOption.Controls.Add(Me.GroupBox2)
+        Me.pnOption.Controls.Add(Me.gbRowFunc)
         Me.pnOption.Controls.Add(Me.gbOpReg)
         Me.pnOption.Controls.Add(Me.gbOpCompany)
         Me.pnOption.Controls.Add(Me.dgvDataSet)
@@ -1991,21 +1991,21 @@ Partial Class MainForm
         Me.ckbBoxPnt.Text = "박스바코드"
         Me.ckbBoxPnt.UseVisualStyleBackColor = True
         '
-        'GroupBox1
+        'gbPrintSetting
         '
-        Me.GroupBox1.Controls.Add(Me.gbPrintDefault)
-        Me.GroupBox1.Controls.Add(Me.gbPtProd)
-        Me.GroupBox1.Controls.Add(Me.gbPtWar)
-        Me.GroupBox1.Controls.Add(Me.gbPtBox)
-        Me.GroupBox1.Controls.Add(Me.btnPtRefresh)
-        Me.GroupBox1.Controls.Add(Me.dgvPrinter)
-        Me.GroupBox1.Font = New System.Drawing.Font("함초롬바탕", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.GroupBox1.Location = New System.Drawing.Point(1151, 83)
-        Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(760, 764)
-        Me.GroupBox1.TabIndex = 71
-        Me.GroupBox1.TabStop = False
-        Me.GroupBox1.Text = "프린터 설정"
+        Me.gbPrintSetting.Controls.Add(Me.gbPrintDefault)
+        Me.gbPrintSetting.Controls.Add(Me.gbPtProd)
+        Me.gbPrintSetting.Controls.Add(Me.gbPtWar)
+        Me.gbPrintSetting.Controls.Add(Me.gbPtBox)
+        Me.gbPrintSetting.Controls.Add(Me.btnPtRefresh)
+        Me.gbPrintSetting.Controls.Add(Me.dgvPrinter)
+        Me.gbPrintSetting.Font = New System.Drawing.Font("함초롬바탕", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.gbPrintSetting.Location = New System.Drawing.Point(1151, 83)
+        Me.gbPrintSetting.Name = "gbPrintSetting"
+        Me.gbPrintSetting.Size = New System.Drawing.Size(760, 764)
+        Me.gbPrintSetting.TabIndex = 71
+        Me.gbPrintSetting.TabStop = False
+        Me.gbPrintSetting.Text = "프린터 설정"
         '
         'gbPrintDefault
         '
@@ -2586,17 +2586,17 @@ Partial Class MainForm
         Me.btnOpExit.Text = "나가기"
         Me.btnOpExit.UseVisualStyleBackColor = True
         '
-        'GroupBox2
+        'gbRowFunc
         '
-        Me.GroupBox2.Controls.Add(Me.btnRegADel)
-        Me.GroupBox2.Controls.Add(Me.btnRegDel)
-        Me.GroupBox2.Font = New System.Drawing.Font("함초롬바탕", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.GroupBox2.Location = New System.Drawing.Point(755, 539)
-        Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(390, 190)
-        Me.GroupBox2.TabIndex = 68
-        Me.GroupBox2.TabStop = False
-        Me.GroupBox2.Text = "항목 기능"
+        Me.gbRowFunc.Controls.Add(Me.btnRegADel)
+        Me.gbRowFunc.Controls.Add(Me.btnRegDel)
+        Me.gbRowFunc.Font = New System.Drawing.Font("함초롬바탕", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.gbRowFunc.Location = New System.Drawing.Point(755, 539)
+        Me.gbRowFunc.Name = "gbRowFunc"
+        Me.gbRowFunc.Size = New System.Drawing.Size(390, 190)
+        Me.gbRowFunc.TabIndex = 68
+        Me.gbRowFunc.TabStop = False
+        Me.gbRowFunc.Text = "항목 기능"
         '
         'btnRegADel
         '
@@ -3028,7 +3028,7 @@ Partial Class MainForm
         Me.gbPrintUse.PerformLayout()
         Me.gbPrintEach.ResumeLayout(False)
         Me.gbPrintEach.PerformLayout()
-        Me.GroupBox1.ResumeLayout(False)
+        Me.gbPrintSetting.ResumeLayout(False)
         Me.gbPrintDefault.ResumeLayout(False)
         Me.pnSerialCheck.ResumeLayout(False)
         Me.pnSerialCheck.PerformLayout()
@@ -3067,7 +3067,7 @@ Partial Class MainForm
         Me.pnPtBox_Name.ResumeLayout(False)
         Me.pnPtBox_Name.PerformLayout()
         CType(Me.dgvPrinter, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.GroupBox2.ResumeLayout(False)
+        Me.gbRowFunc.ResumeLayout(False)
         Me.gbOpReg.ResumeLayout(False)
         Me.pnRegClass.ResumeLayout(False)
         Me.pnRegClass.PerformLayout()
