@@ -4,10 +4,6 @@ Imports System.Text
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-#Region "Variables & Constants"
-
-#End Region
-
 #Region "ETC Functions"
     ''' <summary>
     ''' Returns True only when no row exists for NowDate and the insert then fails. It returns False

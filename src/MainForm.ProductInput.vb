@@ -1,10 +1,6 @@
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-#Region "변수 선언"
-
-#End Region
-
     Private Sub ProdInputFunc(sender As Object, e As EventArgs, SearchData As String)
         StepReset()
         ValueReset()

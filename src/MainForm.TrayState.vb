@@ -3,12 +3,6 @@ Imports System.ComponentModel
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-#Region "변수 선언"
-
-    'Windows Form 디자이너에 필요합니다.
-
-#End Region
-
 #Region "초기 측정 SN Display Menu"
 
     ''' <summary>

@@ -9,10 +9,6 @@ Imports MySql.Data.MySqlClient
 Partial Public Class MainForm
     Inherits Form
 
-
-    'Product Program 전역 변수 선언==============================================================
-    '=============================================================================================
-
     ''' <summary>
     ''' Sends "[shotconf N]" and succeeds only when the device echoes N back as the first parameter
     ''' of its shotconf reply. Failure comes back as the string "False", success as "True".
