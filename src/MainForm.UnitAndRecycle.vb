@@ -527,18 +527,18 @@ BehindError:
         Select Case NowMode
             Case 0
                 If CDbl(ModelCode) = 3 Then
-                    DBCmd = "UPDATE " & ApplyPD1CntDB & " SET PD1_InfoTotalCnt = '" & CStr(CountSelect(CountList.Total)) & "', PD1_InfoMaxOk = '" & CStr(CountSelect(CountList.Success)) & "', PD1_InfoMaxNg = '" & CStr(CountSelect(CountList.Fail)) & "'" & " WHERE PD1_Date = '" & NowDate & "'"
+                    DBCmd = "UPDATE " & ApplyPD1CntDB & " SET PD1_InfoTotalCnt = '" & CountSelect(CountList.Total) & "', PD1_InfoMaxOk = '" & CountSelect(CountList.Success) & "', PD1_InfoMaxNg = '" & CountSelect(CountList.Fail) & "'" & " WHERE PD1_Date = '" & NowDate & "'"
                 ElseIf CDbl(ModelCode) = 5 Then
-                    DBCmd = "UPDATE " & ApplyPD1CntDB & " SET PD1_InfoTotalCnt = '" & CStr(CountSelect(CountList.Total)) & "', PD1_InfoAltoOk = '" & CStr(CountSelect(CountList.Success)) & "', PD1_InfoAltoNg = '" & CStr(CountSelect(CountList.Fail)) & "'" & " WHERE PD1_Date = '" & NowDate & "'"
+                    DBCmd = "UPDATE " & ApplyPD1CntDB & " SET PD1_InfoTotalCnt = '" & CountSelect(CountList.Total) & "', PD1_InfoAltoOk = '" & CountSelect(CountList.Success) & "', PD1_InfoAltoNg = '" & CountSelect(CountList.Fail) & "'" & " WHERE PD1_Date = '" & NowDate & "'"
                 ElseIf CDbl(ModelCode) = 6 Then
-                    DBCmd = "UPDATE " & ApplyPD1CntDB & " SET PD1_InfoTotalCnt = '" & CStr(CountSelect(CountList.Total)) & "', PD1_InfoEffectOk = '" & CStr(CountSelect(CountList.Success)) & "', PD1_InfoEffectNg = '" & CStr(CountSelect(CountList.Fail)) & "'" & " WHERE PD1_Date = '" & NowDate & "'"
+                    DBCmd = "UPDATE " & ApplyPD1CntDB & " SET PD1_InfoTotalCnt = '" & CountSelect(CountList.Total) & "', PD1_InfoEffectOk = '" & CountSelect(CountList.Success) & "', PD1_InfoEffectNg = '" & CountSelect(CountList.Fail) & "'" & " WHERE PD1_Date = '" & NowDate & "'"
                 Else
                     MsgBox("수량 업데이트, 잘못된 경로입니다.", MsgBoxStyle.Critical)
                     TodayCountUpdate = True
                     Exit Function
                 End If
             Case 1
-                DBCmd = "UPDATE " & ApplyPD1CntDB & " SET PD1_RecycleCnt = '" & CStr(CountSelect(CountList.Total)) & "'" & " WHERE PD1_Date = '" & NowDate & "'"
+                DBCmd = "UPDATE " & ApplyPD1CntDB & " SET PD1_RecycleCnt = '" & CountSelect(CountList.Total) & "'" & " WHERE PD1_Date = '" & NowDate & "'"
             Case Else
                 MsgBox("수량 업데이트, 잘못된 경로입니다.", MsgBoxStyle.Critical)
                 TodayCountUpdate = True
