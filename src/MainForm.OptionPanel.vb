@@ -94,37 +94,37 @@ Partial Public Class MainForm
         cboPDInfo.Text = "SELECT!"
         With txbPDModel
             .Text = "대기"
-            .Font = New Font("함초롱바탕", 26)
+            .Font = New Font("함초롬바탕", 26)
             .ForeColor = Color.Black
         End With
         With txbPDType
             .Text = "대기"
-            .Font = New Font("함초롱바탕", 26)
+            .Font = New Font("함초롬바탕", 26)
             .ForeColor = Color.Black
         End With
         With txbPDCC
             .Text = "대기"
-            .Font = New Font("함초롱바탕", 26)
+            .Font = New Font("함초롬바탕", 26)
             .ForeColor = Color.Black
         End With
         With txbPDAgency
             .Text = "대기"
-            .Font = New Font("함초롱바탕", 26)
+            .Font = New Font("함초롬바탕", 26)
             .ForeColor = Color.Black
         End With
         With txbPDCP
             .Text = "대기"
-            .Font = New Font("함초롱바탕", 26)
+            .Font = New Font("함초롬바탕", 26)
             .ForeColor = Color.Black
         End With
         With txbPDColor
             .Text = "대기"
-            .Font = New Font("함초롱바탕", 26)
+            .Font = New Font("함초롬바탕", 26)
             .ForeColor = Color.Black
         End With
         With txbPDNum
             .Text = "대기"
-            .Font = New Font("함초롱바탕", 48)
+            .Font = New Font("함초롬바탕", 48)
             .ForeColor = Color.Black
         End With
     End Sub
@@ -151,39 +151,39 @@ Partial Public Class MainForm
                 ClassCode = dgvDataSet.Rows(SetupRow).Cells(6).Value
                 With txbPDModel
                     .Text = dgvDataSet.Rows(SetupRow).Cells(1).Value
-                    .Font = New Font("함초롱바탕", 26, FontStyle.Bold)
+                    .Font = New Font("함초롬바탕", 26, FontStyle.Bold)
                     .ForeColor = Color.Blue
                 End With
                 With txbPDType
                     .Text = dgvDataSet.Rows(SetupRow).Cells(2).Value
-                    .Font = New Font("함초롱바탕", 26, FontStyle.Bold)
+                    .Font = New Font("함초롬바탕", 26, FontStyle.Bold)
                     .ForeColor = Color.Blue
                 End With
                 With txbPDCC
                     .Text = dgvDataSet.Rows(SetupRow).Cells(3).Value
-                    .Font = New Font("함초롱바탕", 26, FontStyle.Bold)
+                    .Font = New Font("함초롬바탕", 26, FontStyle.Bold)
                     .ForeColor = Color.Blue
                 End With
                 With txbPDAgency
                     .Text = dgvDataSet.Rows(SetupRow).Cells(4).Value
-                    .Font = New Font("함초롱바탕", 26, FontStyle.Bold)
+                    .Font = New Font("함초롬바탕", 26, FontStyle.Bold)
                     .ForeColor = Color.Blue
                 End With
                 With txbPDCP
                     ' The company box shows the option text, not a grid cell. Cell 3, the country
                     ' code, goes to txbPDCC.
                     .Text = txbOpCompany.Text
-                    .Font = New Font("함초롱바탕", 26, FontStyle.Bold)
+                    .Font = New Font("함초롬바탕", 26, FontStyle.Bold)
                     .ForeColor = Color.Blue
                 End With
                 With txbPDColor
                     .Text = dgvDataSet.Rows(SetupRow).Cells(5).Value
-                    .Font = New Font("함초롱바탕", 26, FontStyle.Bold)
+                    .Font = New Font("함초롬바탕", 26, FontStyle.Bold)
                     .ForeColor = Color.Blue
                 End With
                 With txbPDNum
                     .Text = ClassCode
-                    .Font = New Font("함초롱바탕", 48, FontStyle.Bold)
+                    .Font = New Font("함초롬바탕", 48, FontStyle.Bold)
                     .ForeColor = Color.Black
                 End With
                 txbPVSN.Focus()

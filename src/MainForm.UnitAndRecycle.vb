@@ -332,7 +332,7 @@ ReCmdWriteProcess:
             TDDataTxb(i).BackColor = Color.White
         Next
         txbPDNum.Text = "대기"
-        txbPDNum.Font = New Font("함초롱바탕", 48, FontStyle.Bold)
+        txbPDNum.Font = New Font("함초롬바탕", 48, FontStyle.Bold)
         txbPDNum.ForeColor = Color.Black
 
     End Sub
