@@ -57,8 +57,7 @@ Module BrotherPrint
                     If PrintState_Check(PrintName(PrintListNum)) = True Then
                         doc.Open(PrintAddress(PrintListNum))
                         If doc.SetPrinter(PrintName(PrintListNum), True) = True Then
-                            ' Cases 0, 1 and 2 follow BoxCode, Warranty and ProdLabel; the
-                            ' warranty label fills only its text object.
+                            ' The warranty label fills only its text object.
                             Select Case PrintListNum
                                 Case PrintList.BoxCode
                                     doc.GetObject(PrintUseCode(PrintListNum)).Text = PrintText
